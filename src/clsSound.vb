@@ -1,0 +1,61 @@
+Option Explicit On
+Option Strict On
+
+Public Class clsSound
+    Private m_soundBytes As Byte()
+    Private m_fileName As String
+
+    <System.Runtime.InteropServices.DllImport("CoreDll.dll", EntryPoint:="PlaySound", ExactSpelling:=True, CharSet:=System.Runtime.InteropServices.CharSet.Ansi, SetLastError:=True)> _
+      Public Shared Function WCE_PlaySound( _
+         <System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.VBByRefStr)> ByRef szSound As String, _
+         ByVal hMod As IntPtr, _
+         ByVal flags As Integer) _
+         As Integer
+    End Function
+
+    <System.Runtime.InteropServices.DllImport("CoreDll.dll", EntryPoint:="PlaySound", ExactSpelling:=True, CharSet:=System.Runtime.InteropServices.CharSet.Ansi, SetLastError:=True)> _
+      Public Shared Function WCE_PlaySoundBytes(ByVal szSound() As Byte, _
+          ByVal hmod As IntPtr, _
+          ByVal flags As Integer) _
+          As Integer
+    End Function
+
+    ''' <summary>
+    ''' Play passes these values as literals rather than through this enum.
+    ''' </summary>
+    Private Enum Flags
+        SND_SYNC = &H0
+        SND_ASYNC = &H1
+        SND_NODEFAULT = &H2
+        SND_MEMORY = &H4
+        SND_LOOP = &H8
+        SND_NOSTOP = &H10   ' don't stop any currently playing sound
+        SND_NOWAIT = &H2000 ' don't wait if the driver is busy
+        SND_ALIAS = &H10000
+        SND_ALIAS_ID = &H110000
+        SND_FILENAME = &H20000
+        SND_RESOURCE = &H40004
+    End Enum
+
+    Public Sub New(ByVal fileName As String)
+        m_fileName = fileName
+    End Sub
+
+    Public Sub New(ByVal strmSound As IO.Stream)
+        ' ReDim takes the upper bound, so the buffer is one byte longer than the stream. The
+        ' stream must support Length.
+        ReDim m_soundBytes(CInt(strmSound.Length))
+        strmSound.Read(m_soundBytes, 0, CInt(strmSound.Length))
+    End Sub
+
+    Public Sub Play()
+        If Not m_fileName Is Nothing Then
+            ' &H20001 is SND_FILENAME Or SND_ASYNC, so Play returns at once while the file plays.
+            WCE_PlaySound(m_fileName, IntPtr.Zero, &H20001)
+        Else
+            ' &H1 Or &H4 is SND_ASYNC Or SND_MEMORY: the buffer itself holds the sound data, not a
+            ' name.
+            WCE_PlaySoundBytes(m_soundBytes, IntPtr.Zero, &H1 Or &H4)
+        End If
+    End Sub
+End Class

@@ -1,0 +1,350 @@
+Option Compare Text
+Option Explicit On 
+
+Partial Public Class frmUnitConversion
+
+    Private m_iCurrentColourIndex As Integer = -1
+
+    Public Sub New()
+        MyBase.New()
+        InitializeComponent()
+    End Sub
+
+    Private Sub Main_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' DoCalc also uses this title as the caption of its error message box.
+        Me.Text = "Nautical Calculator"
+    End Sub
+
+    Private Sub butCalc_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles butCalc.Click
+        DoCalc()
+    End Sub
+
+    Private Sub DoCalc()
+        Const cg_strInvalidDistance As String = "Distance must be a positive numeric value."
+        ' Shows thousands separators and up to seven decimals with no trailing zeros, e.g.
+        ' 5555.5555556 shows as "5,555.5555556" and 1853 as "1,853".
+        Const cg_strCalcFormat As String = "#,##0.#######"
+
+        Dim dblFathoms As Double
+        Dim dblFeet As Double
+        Dim dblLeagues As Double
+        Dim dblMeters As Double
+        Dim dblNM As Double
+        Dim dblSM As Double
+        Dim dblEntry As Double
+        Dim dblYards As Double
+        Try
+            ' IsNumeric is checked before CDbl so bad text gets this message and not the
+            ' conversion error. Err.Raise throws, so the Catch below shows the text in a message
+            ' box.
+            If Not IsNumeric(txtDistance.Text) Then Err.Raise(100, , cg_strInvalidDistance)
+
+            dblEntry = CDbl(txtDistance.Text)
+            ' Zero is accepted and converts to all zeros. Only negative values are rejected.
+            If dblEntry < 0 Then Err.Raise(100, , cg_strInvalidDistance)
+            ' Results are picked by cboFromUnits.Text, so a unit must be chosen before anything is
+            ' computed.
+            If Me.cboFromUnits.SelectedIndex = -1 Then Err.Raise(100, , "From Units must be selected.")
+            ' Option Compare Text makes these string matches case-insensitive. A Text that matches
+            ' no case leaves every result at 0.
+            Select Case Me.cboFromUnits.Text
+                Case "NM"
+                    dblNM = dblEntry
+                    'conversion factors
+                    dblSM = dblEntry * 0.000621504039776259 / 0.000539665407447383
+                    ' Each factor is how many of the target unit make one meter, so any conversion
+                    ' is entry * (target per meter) / (source per meter). Here 1 NM = 1 /
+                    ' 0.000539665407447383 = 1853 meters.
+                    dblMeters = dblEntry * 1 / 0.000539665407447383
+                    dblYards = dblEntry * 1.09361329833771 / 0.000539665407447383
+                    dblFeet = dblEntry * 3.28083989501312 / 0.000539665407447383
+                    dblFathoms = dblEntry * 0.546805453181423 / 0.000539665407447383
+                    dblLeagues = dblEntry * 0.00018 / 0.000539665407447383
+                Case "SM"
+                    'conversion factors
+                    dblNM = dblEntry * 0.000539665407447383 / 0.000621504039776259
+                    dblSM = dblEntry
+                    dblMeters = dblEntry * 1 / 0.000621504039776259
+                    ' Statute miles, yards, feet and fathoms use exact whole-number ratios (1760,
+                    ' 5280, 880, 3, 2, 6) instead of the per-meter factors.
+                    dblYards = dblEntry * 1760
+                    dblFeet = dblEntry * 5280
+                    dblFathoms = dblEntry * 880
+                    dblLeagues = dblEntry * 0.00018 / 0.000621504039776259
+                Case "Meters"
+                    'conversion factors
+                    dblNM = dblEntry * 0.000539665407447383 / 1
+                    dblSM = dblEntry * 0.000621504039776259 / 1
+                    dblMeters = dblEntry
+                    dblYards = dblEntry * 1.09361329833771 / 1
+                    dblFeet = dblEntry * 3.28083989501312 / 1
+                    dblFathoms = dblEntry * 0.546805453181423 / 1
+                    dblLeagues = dblEntry * 0.00018 / 1
+                Case "Yards"
+                    'conversion factors
+                    dblNM = dblEntry * 0.000539665407447383 / 1.09361329833771
+                    dblSM = dblEntry / 1760
+                    dblMeters = dblEntry * 1 / 1.09361329833771
+                    dblYards = dblEntry
+                    dblFeet = dblEntry * 3
+                    dblFathoms = dblEntry / 2
+                    dblLeagues = dblEntry * 0.00018 / 1.09361329833771
+                Case "Feet"
+                    'conversion factors
+                    dblNM = dblEntry * 0.000539665407447383 / 3.28083989501312
+                    dblSM = dblEntry / 5280
+                    dblMeters = dblEntry * 1 / 3.28083989501312
+                    dblYards = dblEntry / 3
+                    dblFeet = dblEntry
+                    dblFathoms = dblEntry / 6
+                    dblLeagues = dblEntry * 0.00018 / 3.28083989501312
+                Case "Fathoms"
+                    'conversion factors
+                    dblNM = dblEntry * 0.000539665407447383 / 0.546805453181423
+                    dblSM = dblEntry / 880
+                    dblMeters = dblEntry * 1 / 0.546805453181423
+                    dblYards = dblEntry * 2
+                    dblFeet = dblEntry * 6
+                    dblFathoms = dblEntry
+                    dblLeagues = dblEntry * 0.00018 / 0.546805453181423
+                ' Leagues are 0.00018 per meter, so 1 league = 1 / 0.00018 = 5555.56 meters.
+                Case "Leagues"
+                    dblNM = dblEntry * 0.000539665407447383 / 0.00018
+                    dblSM = dblEntry * 0.000621504039776259 / 0.00018
+                    dblMeters = dblEntry * 1 / 0.00018
+                    dblYards = dblEntry * 1.09361329833771 / 0.00018
+                    dblFeet = dblEntry * 3.28083989501312 / 0.00018
+                    dblFathoms = dblEntry * 0.546805453181423 / 0.00018
+                    dblLeagues = dblEntry
+            End Select
+            'results
+            lblValType.Text = Format(dblEntry, cg_strCalcFormat) & " " & cboFromUnits.Text & " equal" & IIf(dblEntry = 1, "s", "") & ":"
+            lblNM.Text = Format(dblNM, cg_strCalcFormat)
+            lblSM.Text = Format(dblSM, cg_strCalcFormat)
+            lblMeters.Text = Format(dblMeters, cg_strCalcFormat)
+            lblYards.Text = Format(dblYards, cg_strCalcFormat)
+            lblFeet.Text = Format(dblFeet, cg_strCalcFormat)
+            lblFathoms.Text = Format(dblFathoms, cg_strCalcFormat)
+            lblLeagues.Text = Format(dblLeagues, cg_strCalcFormat)
+
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, Me.Text)
+        End Try
+    End Sub
+
+    Private Sub txtDistance_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDistance.TextChanged
+        ' Any edit blanks the results so they never show a conversion of a different entry. Blank
+        ' results also disable the copy menu items.
+        ClearResults()
+        SetEditMenus(Me, CType(sender, Control))
+    End Sub
+
+    Private Sub txtDistance_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDistance.GotFocus
+        ' While g_bScreenChanging is set, focus changes leave the edit menus and the input panel
+        ' as they are.
+        If g_bScreenChanging = False Then
+            SetEditMenus(Me, CType(sender, Control))
+            inpSIP.Enabled = True
+        End If
+    End Sub
+
+    Private Sub txtDistance_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDistance.LostFocus
+        ' The input panel is shown only while txtDistance has focus, unless g_bScreenChanging is
+        ' set.
+        If g_bScreenChanging = False Then
+            inpSIP.Enabled = False
+        End If
+    End Sub
+
+    Private Sub mnuCut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuEdit_Cut.Click
+        DoEditMenus(modCommon.enuCMD.CMD_CUT)
+    End Sub
+
+    Private Sub mnuCopy_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuEdit_Copy.Click
+        DoEditMenus(modCommon.enuCMD.CMD_COPY)
+    End Sub
+
+    Private Sub mnuPaste_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuEdit_Paste.Click
+        DoEditMenus(modCommon.enuCMD.CMD_PASTE)
+    End Sub
+
+    Private Sub mnuClear_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuEdit_Clear.Click
+        DoEditMenus(modCommon.enuCMD.CMD_CLEAR)
+    End Sub
+
+    Private Sub mnuEdit_Samples_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEdit_Samples.Click
+        ClearResults()
+        txtDistance.Text = "1"
+        ' Index 1 is "SM" in the combo's item order. The text is set first so that the
+        ' SelectedIndexChanged handler sees numeric text and runs the conversion.
+        cboFromUnits.SelectedIndex = 1
+    End Sub
+
+    Private Sub ClearResults()
+        lblValType.Text = ""
+        lblNM.Text = ""
+        lblSM.Text = ""
+        lblMeters.Text = ""
+        lblYards.Text = ""
+        lblFeet.Text = ""
+        lblFathoms.Text = ""
+        lblLeagues.Text = ""
+    End Sub
+
+    Private Sub mnuCalcs_TimeConv_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_TimeConv.Click
+        GoToForm(modCommon.enuForm.FRM_TIME)
+    End Sub
+
+    Private Sub mnuCalcs_TwoCoords_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_TwoCoords.Click
+        GoToForm(modCommon.enuForm.FRM_2COORDS)
+    End Sub
+
+    Private Sub mnuCalcs_SetDrift_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_SetDrift.Click
+        GoToForm(modCommon.enuForm.FRM_SETDRFT)
+    End Sub
+
+    Private Sub mnuCalcs_CrsToSteer_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_CrsToSteer.Click
+        GoToForm(modCommon.enuForm.FRM_CRS)
+    End Sub
+
+    Private Sub mnuCalcs_CoordBrgDst_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_CoordBrgDst.Click
+        GoToForm(modCommon.enuForm.FRM_CRDBG)
+    End Sub
+
+    Private Sub mnuCalcs_DistHoriz_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_DistHoriz.Click
+        GoToForm(modCommon.enuForm.FRM_DIST)
+    End Sub
+
+
+    Private Sub mnuCalcs_DistSpeed_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_DistSpeed.Click
+        GoToForm(modCommon.enuForm.FRM_DS)
+    End Sub
+
+    Private Sub mnuCalcs_EstTime_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_EstTime.Click
+        GoToForm(modCommon.enuForm.FRM_ERT)
+    End Sub
+
+    Private Sub mnuCalcs_LatLonConv_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_LatLonConv.Click
+        GoToForm(modCommon.enuForm.FRM_ll)
+    End Sub
+
+    Private Sub mnuCalcs_Timer_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_Timer.Click
+        GoToForm(modCommon.enuForm.FRM_TMR)
+    End Sub
+
+    Private Sub mnuCalcs_RiseSet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_RiseSet.Click
+        GoToForm(modCommon.enuForm.FRM_SMR)
+    End Sub
+
+
+    Private Sub mnuCalcs_MoonPhase_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_MoonPhase.Click
+        GoToForm(modCommon.enuForm.FRM_MPH)
+    End Sub
+
+
+    Private Sub mnuCalcs_Beaufort_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_Beaufort.Click
+        GoToForm(modCommon.enuForm.FRM_WSP)
+    End Sub
+
+    Private Sub mnuCalcs_Home_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_Home.Click
+        GoToForm(modCommon.enuForm.FRM_NONE)
+    End Sub
+
+    Private Sub mnuCalcs_About_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_About.Click
+        GoToForm(modCommon.enuForm.FRM_ABT)
+    End Sub
+
+    Private Sub frmUnitConv_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
+        ' The heading is underlined in the foreground colour. The input borders and result
+        ' underlines use the button colour.
+        Dim drawPen As New Pen(modCommon.g_clrColourForeGround)
+        With lblHeading
+            e.Graphics.DrawLine(drawPen, .Left, .Top + .Height, .Left + .Width, .Top + .Height)
+        End With
+        drawPen = New Pen(modCommon.g_clrColourButton)
+        ' Borders around the input controls are drawn only when the colour selection index is not
+        ' 0.
+        If modCommon.g_iColourSelectionIndex <> 0 Then
+            With txtDistance
+                ' Starting at Left-1 with Width+1 puts a one-pixel frame just outside the control
+                ' on every side.
+                e.Graphics.DrawRectangle(drawPen, .Left - 1, .Top - 1, .Width + 1, .Height + 1)
+            End With
+            With cboFromUnits
+                e.Graphics.DrawRectangle(drawPen, .Left - 1, .Top - 1, .Width + 1, .Height + 1)
+            End With
+            With butCalc
+                e.Graphics.DrawRectangle(drawPen, .Left - 1, .Top - 1, .Width + 1, .Height + 1)
+            End With
+        End If
+        ' Each result label gets an underline along its bottom edge.
+        With lblNM
+            e.Graphics.DrawLine(drawPen, .Left, .Top + .Height, .Left + .Width, .Top + .Height)
+        End With
+        With lblSM
+            e.Graphics.DrawLine(drawPen, .Left, .Top + .Height, .Left + .Width, .Top + .Height)
+        End With
+        With lblMeters
+            e.Graphics.DrawLine(drawPen, .Left, .Top + .Height, .Left + .Width, .Top + .Height)
+        End With
+        With lblYards
+            e.Graphics.DrawLine(drawPen, .Left, .Top + .Height, .Left + .Width, .Top + .Height)
+        End With
+        With lblFeet
+            e.Graphics.DrawLine(drawPen, .Left, .Top + .Height, .Left + .Width, .Top + .Height)
+        End With
+        With lblFathoms
+            e.Graphics.DrawLine(drawPen, .Left, .Top + .Height, .Left + .Width, .Top + .Height)
+        End With
+        With lblLeagues
+            e.Graphics.DrawLine(drawPen, .Left, .Top + .Height, .Left + .Width, .Top + .Height)
+        End With
+    End Sub
+
+    Private Sub frmUnitConversion_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+        ' The starting value of -1 makes sure the first activation applies the colours. After
+        ' that, SetColours runs only when the shared colour choice has changed since this form
+        ' last applied it.
+        If m_iCurrentColourIndex <> modCommon.g_iColourSelectionIndex Then
+            m_iCurrentColourIndex = modCommon.g_iColourSelectionIndex
+            SetColours(Me)
+        End If
+        'ensure that the right help file is loaded
+        HelpEx.SetHelp("\Windows\NautCalcPPCHelp.htm#DistanceConversion")
+    End Sub
+
+    Private Sub cboFromUnits_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboFromUnits.SelectedIndexChanged
+        ' A negative entry still passes IsNumeric and reaches DoCalc, which shows the error
+        ' message.
+        If IsNumeric(txtDistance.Text) Then DoCalc()
+    End Sub
+
+    Private Sub mnuMenu_Popup(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuEdit.Popup, mnuCalcs.Popup
+        ' lblNM alone decides whether all four copy items are enabled. DoCalc fills every result
+        ' label and ClearResults empties every one, so all the labels are either filled or blank
+        ' together.
+        mnuEdit_CopyNM.Enabled = CBool(IIf(lblNM.Text = "", False, True))
+        mnuEdit_CopySM.Enabled = mnuEdit_CopyNM.Enabled
+        mnuEdit_CopyMeters.Enabled = mnuEdit_CopyNM.Enabled
+        mnuEdit_CopyFeet.Enabled = mnuEdit_CopyNM.Enabled
+        ' Opening either menu hides the soft input panel.
+        Me.inpSIP.Enabled = False
+    End Sub
+
+    Private Sub mnuEdit_CopyNM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEdit_CopyNM.Click
+        modCommon.ClipBoard = lblNM.Text
+    End Sub
+
+    Private Sub mnuEdit_CopySM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEdit_CopySM.Click
+        modCommon.ClipBoard = lblSM.Text
+    End Sub
+
+    Private Sub mnuEdit_CopyMeters_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEdit_CopyMeters.Click
+        modCommon.ClipBoard = lblMeters.Text
+    End Sub
+
+    Private Sub mnuEdit_CopyFeet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEdit_CopyFeet.Click
+        modCommon.ClipBoard = lblFeet.Text
+    End Sub
+
+End Class
