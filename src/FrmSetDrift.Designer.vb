@@ -622,6 +622,7 @@ Partial Class frmSetDrift
         Me.Controls.Add(Me.cboLat1)
         Me.Controls.Add(Me.Label11)
         Me.Controls.Add(Me.Label10)
+        Me.ClientSize = New System.Drawing.Size(240, 268)
         Me.MaximizeBox = False
         Me.Menu = Me.mnuMain
 

@@ -234,79 +234,79 @@ Public Class frmSetDrift
     End Sub
 
     Private Sub mnuCalcs_TimeConv_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_TimeConv.Click
-        GoToForm(g_enCalcForms.enTimeConv)
+        GoToForm(g_iFUNC_TIME_CONV)
     End Sub
 
     Private Sub mnuCalcs_DistConv_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_DistConv.Click
-        GoToForm(g_enCalcForms.enDistConv)
+        GoToForm(g_iFUNC_DIST_CONV)
     End Sub
 
     Private Sub mnuCalcs_TwoCoords_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_TwoCoords.Click
-        GoToForm(g_enCalcForms.enTwoCoords)
+        GoToForm(g_iFUNC_TWO_COORD)
     End Sub
 
     Private Sub mnuCalcs_CrsToSteer_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_CrsToSteer.Click
-        GoToForm(g_enCalcForms.enCrsToSteer)
+        GoToForm(g_iFUNC_CRS_TO_STEER)
     End Sub
 
     Private Sub mnuCalcs_CoordBrgDst_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_CoordBrgDst.Click
-        GoToForm(g_enCalcForms.enCoordBrgDst)
+        GoToForm(g_iFUNC_COORD_BRG_DIST)
     End Sub
 
     Private Sub mnuCalcs_DistHoriz_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_DistHoriz.Click
-        GoToForm(g_enCalcForms.enDistHoriz)
+        GoToForm(g_iFUNC_DIST_HORIZ)
     End Sub
 
     Private Sub mnuCalcs_DistSpeed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_DistSpeed.Click
-        GoToForm(g_enCalcForms.enDistSpeed)
+        GoToForm(g_iFUNC_DIST_SPEED)
     End Sub
 
     Private Sub mnuCalcs_EstTime_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_EstTime.Click
-        GoToForm(g_enCalcForms.enEstTime)
+        GoToForm(g_iFUNC_ETE_ETA)
     End Sub
 
     Private Sub mnuCalcs_LatLonConv_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_LatLonConv.Click
-        GoToForm(g_enCalcForms.enLatLonConv)
+        GoToForm(g_iFUNC_LATLON_CONV)
     End Sub
 
     Private Sub mnuCalcs_Timer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_Timer.Click
-        GoToForm(g_enCalcForms.enTimer)
+        GoToForm(g_iFUNC_TIMER)
     End Sub
 
     Private Sub mnuCalcs_RiseSet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_RiseSet.Click
-        GoToForm(g_enCalcForms.enRiseSet)
+        GoToForm(g_iFUNC_RISESET)
     End Sub
 
     Private Sub mnuCalcs_MoonPhase_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_MoonPhase.Click
-        GoToForm(g_enCalcForms.enMoonPhase)
+        GoToForm(g_iFUNC_MOONPHASE)
     End Sub
 
     Private Sub mnuCalcs_Beaufort_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_Beaufort.Click
-        GoToForm(g_enCalcForms.enBeaufort)
+        GoToForm(g_iFUNC_BEAUFORT)
     End Sub
 
     Private Sub mnuCalcs_Home_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_Home.Click
-        GoToForm(g_enCalcForms.enHome)
+        GoToForm(g_iFORM_MAIN)
     End Sub
 
     Private Sub mnuCalcs_About_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_About.Click
-        GoToForm(g_enCalcForms.enAbout)
+        GoToForm(g_iFORM_ABOUT)
     End Sub
 
     Private Sub mnuCut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuEdit_Cut.Click
-        DoEditMenus(g_enEdits.enCut)
+        DoEditMenus(g_iEDIT_CUT)
     End Sub
 
     Private Sub mnuCopy_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuEdit_Copy.Click
-        DoEditMenus(g_enEdits.enCopy)
+        DoEditMenus(g_iEDIT_COPY)
     End Sub
 
     Private Sub mnuPaste_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuEdit_Paste.Click
-        DoEditMenus(g_enEdits.enPaste)
+        DoEditMenus(g_iEDIT_PASTE)
     End Sub
 
     Private Sub mnuClear_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuEdit_Clear.Click
-        DoEditMenus(g_enEdits.enClear)
+        DoEditMenus(g_iEDIT_CLEAR)
     End Sub
 
     ''' <summary>

@@ -430,6 +430,7 @@ Partial Public Class frmCoordBrgDist
         Me.Controls.Add(Me.Label44)
         Me.Controls.Add(Me.Label45)
         Me.Controls.Add(Me.lblHeading)
+        Me.ClientSize = New System.Drawing.Size(240, 268)
         Me.MaximizeBox = False
         Me.Menu = Me.mnuMain
 

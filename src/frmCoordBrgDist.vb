@@ -279,85 +279,85 @@ Public Class frmCoordBrgDist
 #Region " MENU HANDLING "
 
     Private Sub mnuCalcs_TimeConv_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_TimeConv.Click
-        GoToForm(eFormNames.frmTimeCalcsAndConv)
+        GoToForm(g_iFUNC_TIME_CONV)
     End Sub
 
     Private Sub mnuCalcs_DistConv_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_DistConv.Click
-        GoToForm(eFormNames.frmDistanceConversion)
+        GoToForm(g_iFUNC_DIST_CONV)
     End Sub
 
     Private Sub mnuCalcs_TwoCoords_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_TwoCoords.Click
-        GoToForm(eFormNames.frmCoordCoordBrgDist)
+        GoToForm(g_iFUNC_TWO_COORD)
     End Sub
 
     Private Sub mnuCalcs_SetDrift_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_SetDrift.Click
-        GoToForm(eFormNames.frmSetDrift)
+        GoToForm(g_iFUNC_SET_DRIFT)
     End Sub
 
     Private Sub mnuCalcs_CrsToSteer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_CrsToSteer.Click
-        GoToForm(eFormNames.frmCourseToSteerBrgDistTime)
+        GoToForm(g_iFUNC_CRS_TO_STEER)
     End Sub
 
     Private Sub mnuCalcs_CoordBrgDst_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_CoordBrgDst.Click
-        GoToForm(eFormNames.frmCoordBrgDist)
+        GoToForm(g_iFUNC_COORD_BRG_DIST)
     End Sub
 
     Private Sub mnuCalcs_DistHoriz_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_DistHoriz.Click
-        GoToForm(eFormNames.frmDistToHorizonOrFeature)
+        GoToForm(g_iFUNC_DIST_HORIZ)
 
     End Sub
 
     Private Sub mnuCalcs_DistSpeed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_DistSpeed.Click
-        GoToForm(eFormNames.frmSpeedDistTime)
+        GoToForm(g_iFUNC_DIST_SPEED)
     End Sub
 
     Private Sub mnuCalcs_EstTime_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_EstTime.Click
-        GoToForm(eFormNames.frmETEandETA)
+        GoToForm(g_iFUNC_ETE_ETA)
     End Sub
 
     Private Sub mnuCalcs_LatLonConv_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_LatLonConv.Click
-        GoToForm(eFormNames.frmLatLonConversion)
+        GoToForm(g_iFUNC_LATLON_CONV)
     End Sub
 
     Private Sub mnuCalcs_Timer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_Timer.Click
-        GoToForm(eFormNames.frmChronometer)
+        GoToForm(g_iFUNC_TIMER)
     End Sub
 
     Private Sub mnuCalcs_RiseSet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_RiseSet.Click
-        GoToForm(eFormNames.frmSunMoonRiseSet)
+        GoToForm(g_iFUNC_RISESET)
     End Sub
 
     Private Sub mnuCalcs_MoonPhase_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_MoonPhase.Click
-        GoToForm(eFormNames.frmMoonPhase)
+        GoToForm(g_iFUNC_MOONPHASE)
     End Sub
 
     Private Sub mnuCalcs_Beaufort_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_Beaufort.Click
-        GoToForm(eFormNames.frmBeaufort)
+        GoToForm(g_iFUNC_BEAUFORT)
     End Sub
 
     Private Sub mnuCalcs_Home_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_Home.Click
-        GoToForm(eFormNames.frmNauticalCalculator)
+        GoToForm(g_iFORM_MAIN)
     End Sub
 
     Private Sub mnuCalcs_About_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_About.Click
-        GoToForm(eFormNames.frmAbout)
+        GoToForm(g_iFORM_ABOUT)
     End Sub
 
 
     Private Sub mnuCut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEdit_Cut.Click
-        DoEditMenus(eEditActions.eCut)
+        DoEditMenus(g_iEDIT_CUT)
     End Sub
 
     Private Sub mnuCopy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEdit_Copy.Click
-        DoEditMenus(eEditActions.eCopy)
+        DoEditMenus(g_iEDIT_COPY)
     End Sub
 
     Private Sub mnuPaste_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEdit_Paste.Click
-        DoEditMenus(eEditActions.ePaste)
+        DoEditMenus(g_iEDIT_PASTE)
     End Sub
 
     Private Sub mnuClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEdit_Clear.Click
-        DoEditMenus(eEditActions.eClear)
+        DoEditMenus(g_iEDIT_CLEAR)
     End Sub
 
     Private Sub mnuEdit_Samples_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEdit_Samples.Click

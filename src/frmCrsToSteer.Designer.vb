@@ -394,6 +394,7 @@ Partial Class frmCrsToSteer
         Me.Controls.Add(Me.txtSpeed)
         Me.Controls.Add(Me.Label46)
         Me.Controls.Add(Me.txtCMG)
+        Me.ClientSize = New System.Drawing.Size(240, 268)
         Me.MaximizeBox = False
         Me.Menu = Me.mnuMain
 

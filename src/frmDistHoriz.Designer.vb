@@ -403,6 +403,7 @@ Partial Class frmDistHoriz
         Me.Controls.Add(Me.butCalc)
         Me.Controls.Add(Me.txtObsElev)
         Me.Controls.Add(Me.lblHeading)
+        Me.ClientSize = New System.Drawing.Size(240, 268)
         Me.MaximizeBox = False
         Me.Menu = Me.mnuMain
 

@@ -239,6 +239,7 @@ Partial Class frmDistSpeed
         Me.Controls.Add(Me.optSpeed)
         Me.Controls.Add(Me.Label35)
         Me.Controls.Add(Me.optDistance)
+        Me.ClientSize = New System.Drawing.Size(240, 268)
         Me.MaximizeBox = False
         Me.Menu = Me.mnuMain
     End Sub

@@ -347,6 +347,7 @@ Partial Class frmETEETA
         Me.Controls.Add(Me.lblETA)
         Me.Controls.Add(Me.lblETE)
         Me.Controls.Add(Me.lblHeading)
+        Me.ClientSize = New System.Drawing.Size(240, 268)
         Me.MaximizeBox = False
         Me.Menu = Me.mnuMain
 

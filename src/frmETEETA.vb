@@ -164,67 +164,67 @@ Public Class frmETEETA
     End Sub
 
     Private Sub mnuCalcs_TimeConv_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_TimeConv.Click
-        GoToForm(FormId.TimeConv)
+        GoToForm(g_iFUNC_TIME_CONV)
     End Sub
 
     Private Sub mnuCalcs_DistConv_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_DistConv.Click
-        GoToForm(FormId.DistConv)
+        GoToForm(g_iFUNC_DIST_CONV)
     End Sub
 
     Private Sub mnuCalcs_TwoCoords_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_TwoCoords.Click
-        GoToForm(FormId.TwoCoords)
+        GoToForm(g_iFUNC_TWO_COORD)
     End Sub
 
     Private Sub mnuCalcs_SetDrift_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_SetDrift.Click
-        GoToForm(FormId.SetAndDrift)
+        GoToForm(g_iFUNC_SET_DRIFT)
     End Sub
 
     Private Sub mnuCalcs_CrsToSteer_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_CrsToSteer.Click
-        GoToForm(FormId.CourseToSteer)
+        GoToForm(g_iFUNC_CRS_TO_STEER)
     End Sub
 
     Private Sub mnuCalcs_CoordBrgDst_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_CoordBrgDst.Click
-        GoToForm(FormId.CoordBrgDist)
+        GoToForm(g_iFUNC_COORD_BRG_DIST)
     End Sub
 
     Private Sub mnuCalcs_DistHoriz_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_DistHoriz.Click
-        GoToForm(FormId.DistToHorizon)
+        GoToForm(g_iFUNC_DIST_HORIZ)
     End Sub
 
     Private Sub mnuCalcs_DistSpeed_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_DistSpeed.Click
-        GoToForm(FormId.DistAndSpeed)
+        GoToForm(g_iFUNC_DIST_SPEED)
     End Sub
 
     Private Sub mnuCalcs_EstTime_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_EstTime.Click
-        GoToForm(FormId.ETEETA)
+        GoToForm(g_iFUNC_ETE_ETA)
     End Sub
 
     Private Sub mnuCalcs_LatLonConv_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_LatLonConv.Click
-        GoToForm(FormId.LatLonConv)
+        GoToForm(g_iFUNC_LATLON_CONV)
     End Sub
 
     Private Sub mnuCalcs_Timer_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_Timer.Click
-        GoToForm(FormId.Timer)
+        GoToForm(g_iFUNC_TIMER)
     End Sub
 
     Private Sub mnuCalcs_RiseSet_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_RiseSet.Click
-        GoToForm(FormId.RiseAndSet)
+        GoToForm(g_iFUNC_RISESET)
     End Sub
 
     Private Sub mnuCalcs_MoonPhase_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_MoonPhase.Click
-        GoToForm(FormId.MoonPhase)
+        GoToForm(g_iFUNC_MOONPHASE)
     End Sub
 
     Private Sub mnuCalcs_Beaufort_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_Beaufort.Click
-        GoToForm(FormId.BeaufortScale)
+        GoToForm(g_iFUNC_BEAUFORT)
     End Sub
 
     Private Sub mnuCalcs_Home_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_Home.Click
-        GoToForm(FormId.Home)
+        GoToForm(g_iFORM_MAIN)
     End Sub
 
     Private Sub mnuCalcs_About_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_About.Click
-        GoToForm(FormId.About)
+        GoToForm(g_iFORM_ABOUT)
     End Sub
 
     Private Sub frmETEETA_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint

@@ -418,6 +418,7 @@ Partial Class frmLatLonConv
         Me.Controls.Add(Me.lblLatDeg2)
         Me.Controls.Add(Me.lblLonDeg1)
         Me.Controls.Add(Me.lblLatDeg1)
+        Me.ClientSize = New System.Drawing.Size(240, 268)
         Me.MaximizeBox = False
         Me.Menu = Me.mnuMain
     End Sub

@@ -486,55 +486,55 @@ Public Class frmLatLonConv
     Private Sub mnuCalcs_TimeConv_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_TimeConv.Click
         ' Each item passes its screen to GoToForm. This screen's own item is checked and disabled
         ' in the designer.
-        GoToForm(g_NC.enumCalcs.TimeConv)
+        GoToForm(g_iFUNC_TIME_CONV)
     End Sub
     Private Sub mnuCalcs_DistConv_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_DistConv.Click
-        GoToForm(g_NC.enumCalcs.DistConv)
+        GoToForm(g_iFUNC_DIST_CONV)
     End Sub
     Private Sub mnuCalcs_TwoCoords_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_TwoCoords.Click
-        GoToForm(g_NC.enumCalcs.TwoCoords)
+        GoToForm(g_iFUNC_TWO_COORD)
     End Sub
     Private Sub mnuCalcs_SetDrift_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_SetDrift.Click
-        GoToForm(g_NC.enumCalcs.SetDrift)
+        GoToForm(g_iFUNC_SET_DRIFT)
     End Sub
     Private Sub mnuCalcs_CrsToSteer_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_CrsToSteer.Click
-        GoToForm(g_NC.enumCalcs.CrsToSteer)
+        GoToForm(g_iFUNC_CRS_TO_STEER)
     End Sub
     Private Sub mnuCalcs_CoordBrgDst_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_CoordBrgDst.Click
-        GoToForm(g_NC.enumCalcs.CoordBrgDst)
+        GoToForm(g_iFUNC_COORD_BRG_DIST)
     End Sub
     Private Sub mnuCalcs_DistHoriz_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_DistHoriz.Click
-        GoToForm(g_NC.enumCalcs.Horizon)
+        GoToForm(g_iFUNC_DIST_HORIZ)
     End Sub
     Private Sub mnuCalcs_DistSpeed_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_DistSpeed.Click
-        GoToForm(g_NC.enumCalcs.DistSpeed)
+        GoToForm(g_iFUNC_DIST_SPEED)
     End Sub
     Private Sub mnuCalcs_EstTime_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_EstTime.Click
-        GoToForm(g_NC.enumCalcs.EstTime)
+        GoToForm(g_iFUNC_ETE_ETA)
     End Sub
     Private Sub mnuCalcs_LatLonConv_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_LatLonConv.Click
-        GoToForm(g_NC.enumCalcs.LatLonConv)
+        GoToForm(g_iFUNC_LATLON_CONV)
     End Sub
 
     Private Sub mnuCalcs_Timer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_Timer.Click
-        GoToForm(g_NC.enumCalcs.Timer)
+        GoToForm(g_iFUNC_TIMER)
     End Sub
 
     Private Sub mnuCalcs_RiseSet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_RiseSet.Click
-        GoToForm(g_NC.enumCalcs.RiseSet)
+        GoToForm(g_iFUNC_RISESET)
     End Sub
     Private Sub mnuCalcs_MoonPhase_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_MoonPhase.Click
-        GoToForm(g_NC.enumCalcs.Moon)
+        GoToForm(g_iFUNC_MOONPHASE)
     End Sub
     Private Sub mnuCalcs_Beaufort_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_Beaufort.Click
-        GoToForm(g_NC.enumCalcs.Beaufort)
+        GoToForm(g_iFUNC_BEAUFORT)
     End Sub
 
     Private Sub mnuCalcs_Home_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_Home.Click
-        GoToForm(g_NC.enumCalcs.Home)
+        GoToForm(g_iFORM_MAIN)
     End Sub
     Private Sub mnuCalcs_About_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_About.Click
-        GoToForm(g_NC.enumCalcs.About)
+        GoToForm(g_iFORM_ABOUT)
     End Sub
 
     ''' <summary>
@@ -555,16 +555,16 @@ Public Class frmLatLonConv
     End Sub
 
     Private Sub mnuCut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuEdit_Cut.Click
-        DoEditMenus(enumEdit.CutText)
+        DoEditMenus(g_iEDIT_CUT)
     End Sub
     Private Sub mnuCopy_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuEdit_Copy.Click
-        DoEditMenus(enumEdit.CopyText)
+        DoEditMenus(g_iEDIT_COPY)
     End Sub
     Private Sub mnuPaste_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuEdit_Paste.Click
-        DoEditMenus(enumEdit.PasteText)
+        DoEditMenus(g_iEDIT_PASTE)
     End Sub
     Private Sub mnuClear_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuEdit_Clear.Click
-        DoEditMenus(enumEdit.ClearText)
+        DoEditMenus(g_iEDIT_CLEAR)
     End Sub
 
     ''' <summary>

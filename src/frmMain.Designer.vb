@@ -339,6 +339,7 @@ Partial Public Class frmMain
         Me.Controls.Add(Me.lblWebSite)
         Me.Controls.Add(Me.lblCopyright)
         Me.Controls.Add(Me.lblDisclaimer2)
+        Me.ClientSize = New System.Drawing.Size(240, 268)
         Me.MaximizeBox = False
         Me.Menu = Me.mnuMain
         Me.MinimizeBox = False

@@ -244,6 +244,7 @@ Partial Class frmMoonPhase
         Me.Controls.Add(Me.lblHeading)
         Me.Controls.Add(Me.butMonthNext)
         Me.Controls.Add(Me.butMonthPrev)
+        Me.ClientSize = New System.Drawing.Size(240, 268)
         Me.MaximizeBox = False
         Me.Menu = Me.mnuMain
     End Sub

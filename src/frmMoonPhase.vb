@@ -586,52 +586,52 @@ Public Class frmMoonPhase
 
 #Region "Handle Main Menu Options"
 	Private Sub mnuCalcs_TimeConv_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_TimeConv.Click
-		GoToForm(frms.TimeCalcs)
+		GoToForm(g_iFUNC_TIME_CONV)
 	End Sub
 	Private Sub mnuCalcs_DistConv_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_DistConv.Click
-		GoToForm(frms.DistCalcs)
+		GoToForm(g_iFUNC_DIST_CONV)
 	End Sub
 	Private Sub mnuCalc_About_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_About.Click
-		GoToForm(frms.About)
+		GoToForm(g_iFORM_ABOUT)
 	End Sub
 	Private Sub mnuCalcs_TwoCoords_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_TwoCoords.Click
-		GoToForm(frms.BrgDst)
+		GoToForm(g_iFUNC_TWO_COORD)
 	End Sub
 	Private Sub mnuCalcs_SetDrift_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_SetDrift.Click
-		GoToForm(frms.SetDrift)
+		GoToForm(g_iFUNC_SET_DRIFT)
 	End Sub
 	Private Sub mnuCalcs_CrsToSteer_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_CrsToSteer.Click
-		GoToForm(frms.CrsToSteer)
+		GoToForm(g_iFUNC_CRS_TO_STEER)
 	End Sub
 	Private Sub mnuCalcs_CoordBrgDst_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_CoordBrgDst.Click
-		GoToForm(frms.CoordBrgDst)
+		GoToForm(g_iFUNC_COORD_BRG_DIST)
 	End Sub
 	Private Sub mnuCalcs_DistHoriz_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_DistHoriz.Click
-		GoToForm(frms.DistHoriz)
+		GoToForm(g_iFUNC_DIST_HORIZ)
 	End Sub
 	Private Sub mnuCalcs_DistSpeed_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_DistSpeed.Click
-		GoToForm(frms.SpeedDist)
+		GoToForm(g_iFUNC_DIST_SPEED)
 	End Sub
 	Private Sub mnuCalcs_EstTime_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_EstTime.Click
-		GoToForm(frms.ExpTime)
+		GoToForm(g_iFUNC_ETE_ETA)
 	End Sub
 	Private Sub mnuCalcs_LatLonConv_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_LatLonConv.Click
-		GoToForm(frms.LatLon)
+		GoToForm(g_iFUNC_LATLON_CONV)
 	End Sub
 	Private Sub mnuCalcs_Timer_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_Timer.Click
-		GoToForm(frms.Timers)
+		GoToForm(g_iFUNC_TIMER)
 	End Sub
 	Private Sub mnuCalcs_RiseSet_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_RiseSet.Click
-		GoToForm(frms.RiseSet)
+		GoToForm(g_iFUNC_RISESET)
 	End Sub
 	Private Sub mnuCalcs_Beaufort_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_Beaufort.Click
-		GoToForm(frms.Beaufort)
+		GoToForm(g_iFUNC_BEAUFORT)
 	End Sub
 	Private Sub mnuCalcs_Home_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_Home.Click
-		GoToForm(frms.Home)
+		GoToForm(g_iFORM_MAIN)
 	End Sub
 	Private Sub mnuCalcs_About_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_About.Click
-		GoToForm(frms.About)
+		GoToForm(g_iFORM_ABOUT)
 	End Sub
 #End Region
 

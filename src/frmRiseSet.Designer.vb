@@ -752,6 +752,7 @@ Partial Public Class frmRiseSet
         Me.Controls.Add(Me.butNext)
         Me.Controls.Add(Me.butPrev)
         Me.Controls.Add(Me.lblHeading)
+        Me.ClientSize = New System.Drawing.Size(240, 268)
         Me.MaximizeBox = False
         Me.Menu = Me.mnuMain
 

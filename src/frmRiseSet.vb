@@ -633,97 +633,97 @@ Partial Public Class frmRiseSet
 
     Private Sub mnuCalcs_TimeConv_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_TimeConv.Click
 
-        GoToForm(clsCurrentForm.enCurrentForm.frmTimeConvert)
+        GoToForm(g_iFUNC_TIME_CONV)
 
     End Sub
     Private Sub mnuCalcs_DistConv_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_DistConv.Click
 
-        GoToForm(clsCurrentForm.enCurrentForm.frmDistConvert)
+        GoToForm(g_iFUNC_DIST_CONV)
 
     End Sub
     Private Sub mnuCalcs_TwoCoords_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_TwoCoords.Click
 
-        GoToForm(clsCurrentForm.enCurrentForm.frmTwoPosns)
+        GoToForm(g_iFUNC_TWO_COORD)
 
     End Sub
     Private Sub mnuCalcs_SetDrift_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_SetDrift.Click
 
-        GoToForm(clsCurrentForm.enCurrentForm.frmSetDrift)
+        GoToForm(g_iFUNC_SET_DRIFT)
 
     End Sub
     Private Sub mnuCalcs_CrsToSteer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_CrsToSteer.Click
 
-        GoToForm(clsCurrentForm.enCurrentForm.frmCrsToSteer)
+        GoToForm(g_iFUNC_CRS_TO_STEER)
 
     End Sub
     Private Sub mnuCalcs_CoordBrgDst_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_CoordBrgDst.Click
 
-        GoToForm(clsCurrentForm.enCurrentForm.frmCoordBrgDst)
+        GoToForm(g_iFUNC_COORD_BRG_DIST)
 
     End Sub
     Private Sub mnuCalcs_DistHoriz_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_DistHoriz.Click
 
-        GoToForm(clsCurrentForm.enCurrentForm.frmDistHorizon)
+        GoToForm(g_iFUNC_DIST_HORIZ)
 
     End Sub
     Private Sub mnuCalcs_DistSpeed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_DistSpeed.Click
 
-        GoToForm(clsCurrentForm.enCurrentForm.frmDistSpeedTime)
+        GoToForm(g_iFUNC_DIST_SPEED)
 
     End Sub
     Private Sub mnuCalcs_EstTime_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_EstTime.Click
 
-        GoToForm(clsCurrentForm.enCurrentForm.frmEstTime)
+        GoToForm(g_iFUNC_ETE_ETA)
 
     End Sub
     Private Sub mnuCalcs_LatLonConv_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_LatLonConv.Click
 
-        GoToForm(clsCurrentForm.enCurrentForm.frmLatLon)
+        GoToForm(g_iFUNC_LATLON_CONV)
 
     End Sub
     Private Sub mnuCalcs_Timer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_Timer.Click
 
-        GoToForm(clsCurrentForm.enCurrentForm.frmChrono)
+        GoToForm(g_iFUNC_TIMER)
 
     End Sub
     Private Sub mnuCalcs_MoonPhase_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_MoonPhase.Click
 
-        GoToForm(clsCurrentForm.enCurrentForm.frmMoonPhase)
+        GoToForm(g_iFUNC_MOONPHASE)
 
     End Sub
     Private Sub mnuCalcs_Beaufort_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_Beaufort.Click
 
-        GoToForm(clsCurrentForm.enCurrentForm.frmBeaufort)
+        GoToForm(g_iFUNC_BEAUFORT)
 
     End Sub
     Private Sub mnuCalcs_Home_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_Home.Click
 
-        GoToForm(clsCurrentForm.enCurrentForm.frmHome)
+        GoToForm(g_iFORM_MAIN)
 
     End Sub
     Private Sub mnuCalcs_About_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_About.Click
 
-        GoToForm(clsCurrentForm.enCurrentForm.frmAbout)
+        GoToForm(g_iFORM_ABOUT)
 
     End Sub
     Private Sub mnuCut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEdit_Cut.Click
 
-        DoEditMenus(clsEdits.enEditMenu.menCut)
+        DoEditMenus(g_iEDIT_CUT)
 
     End Sub
     Private Sub mnuCopy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEdit_Copy.Click
 
-        DoEditMenus(clsEdits.enEditMenu.menCopy)
+        DoEditMenus(g_iEDIT_COPY)
 
     End Sub
     Private Sub mnuPaste_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEdit_Paste.Click
 
-        DoEditMenus(clsEdits.enEditMenu.menPaste)
+        DoEditMenus(g_iEDIT_PASTE)
 
     End Sub
     Private Sub mnuClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEdit_Clear.Click
 
-        DoEditMenus(clsEdits.enEditMenu.menDelete)
+        DoEditMenus(g_iEDIT_CLEAR)
 
     End Sub
     Private Sub butPrev_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butPrev.Click

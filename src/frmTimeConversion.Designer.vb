@@ -487,6 +487,7 @@ Partial Class frmTimeConversion
         Me.Controls.Add(Me.lblHeading)
         Me.Controls.Add(Me.Label4)
         Me.Controls.Add(Me.txtMinutes)
+        Me.ClientSize = New System.Drawing.Size(240, 268)
         Me.MaximizeBox = False
         Me.Menu = Me.mnuMain
 

@@ -464,6 +464,7 @@ Partial Public Class frmUnitConversion
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.butCalc)
         Me.Controls.Add(Me.txtDistance)
+        Me.ClientSize = New System.Drawing.Size(240, 268)
         Me.MaximizeBox = False
         Me.Menu = Me.mnuMain
 

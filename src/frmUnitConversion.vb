@@ -157,19 +157,19 @@ Partial Public Class frmUnitConversion
     End Sub
 
     Private Sub mnuCut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuEdit_Cut.Click
-        DoEditMenus(modCommon.enuCMD.CMD_CUT)
+        DoEditMenus(g_iEDIT_CUT)
     End Sub
 
     Private Sub mnuCopy_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuEdit_Copy.Click
-        DoEditMenus(modCommon.enuCMD.CMD_COPY)
+        DoEditMenus(g_iEDIT_COPY)
     End Sub
 
     Private Sub mnuPaste_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuEdit_Paste.Click
-        DoEditMenus(modCommon.enuCMD.CMD_PASTE)
+        DoEditMenus(g_iEDIT_PASTE)
     End Sub
 
     Private Sub mnuClear_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuEdit_Clear.Click
-        DoEditMenus(modCommon.enuCMD.CMD_CLEAR)
+        DoEditMenus(g_iEDIT_CLEAR)
     End Sub
 
     Private Sub mnuEdit_Samples_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEdit_Samples.Click
@@ -192,66 +192,66 @@ Partial Public Class frmUnitConversion
     End Sub
 
     Private Sub mnuCalcs_TimeConv_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_TimeConv.Click
-        GoToForm(modCommon.enuForm.FRM_TIME)
+        GoToForm(g_iFUNC_TIME_CONV)
     End Sub
 
     Private Sub mnuCalcs_TwoCoords_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_TwoCoords.Click
-        GoToForm(modCommon.enuForm.FRM_2COORDS)
+        GoToForm(g_iFUNC_TWO_COORD)
     End Sub
 
     Private Sub mnuCalcs_SetDrift_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_SetDrift.Click
-        GoToForm(modCommon.enuForm.FRM_SETDRFT)
+        GoToForm(g_iFUNC_SET_DRIFT)
     End Sub
 
     Private Sub mnuCalcs_CrsToSteer_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_CrsToSteer.Click
-        GoToForm(modCommon.enuForm.FRM_CRS)
+        GoToForm(g_iFUNC_CRS_TO_STEER)
     End Sub
 
     Private Sub mnuCalcs_CoordBrgDst_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_CoordBrgDst.Click
-        GoToForm(modCommon.enuForm.FRM_CRDBG)
+        GoToForm(g_iFUNC_COORD_BRG_DIST)
     End Sub
 
     Private Sub mnuCalcs_DistHoriz_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_DistHoriz.Click
-        GoToForm(modCommon.enuForm.FRM_DIST)
+        GoToForm(g_iFUNC_DIST_HORIZ)
     End Sub
 
 
     Private Sub mnuCalcs_DistSpeed_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_DistSpeed.Click
-        GoToForm(modCommon.enuForm.FRM_DS)
+        GoToForm(g_iFUNC_DIST_SPEED)
     End Sub
 
     Private Sub mnuCalcs_EstTime_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_EstTime.Click
-        GoToForm(modCommon.enuForm.FRM_ERT)
+        GoToForm(g_iFUNC_ETE_ETA)
     End Sub
 
     Private Sub mnuCalcs_LatLonConv_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_LatLonConv.Click
-        GoToForm(modCommon.enuForm.FRM_ll)
+        GoToForm(g_iFUNC_LATLON_CONV)
     End Sub
 
     Private Sub mnuCalcs_Timer_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_Timer.Click
-        GoToForm(modCommon.enuForm.FRM_TMR)
+        GoToForm(g_iFUNC_TIMER)
     End Sub
 
     Private Sub mnuCalcs_RiseSet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_RiseSet.Click
-        GoToForm(modCommon.enuForm.FRM_SMR)
+        GoToForm(g_iFUNC_RISESET)
     End Sub
 
 
     Private Sub mnuCalcs_MoonPhase_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_MoonPhase.Click
-        GoToForm(modCommon.enuForm.FRM_MPH)
+        GoToForm(g_iFUNC_MOONPHASE)
     End Sub
 
 
     Private Sub mnuCalcs_Beaufort_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_Beaufort.Click
-        GoToForm(modCommon.enuForm.FRM_WSP)
+        GoToForm(g_iFUNC_BEAUFORT)
     End Sub
 
     Private Sub mnuCalcs_Home_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_Home.Click
-        GoToForm(modCommon.enuForm.FRM_NONE)
+        GoToForm(g_iFORM_MAIN)
     End Sub
 
     Private Sub mnuCalcs_About_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_About.Click
-        GoToForm(modCommon.enuForm.FRM_ABT)
+        GoToForm(g_iFORM_ABOUT)
     End Sub
 
     Private Sub frmUnitConv_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint

@@ -1,0 +1,59 @@
+Imports System.IO
+
+''' <summary>
+''' Starts frmMain as the program does, from a state that a test chooses: a new user's (no trial
+''' start date, no settings) or the one the last start left. The trial start date that was there
+''' before the tests is put back when the run ends.
+''' </summary>
+Public Module Program
+  Public Const TrialFile As String = "/Windows/1378.dat"
+  Private m_cSavedTrial As String = Nothing
+  Private m_bSaved As Boolean = False
+
+  Public Sub NewUser()
+    If Not m_bSaved Then
+      If File.Exists(TrialFile) Then m_cSavedTrial = File.ReadAllText(TrialFile)
+      AddHandler AppDomain.CurrentDomain.ProcessExit, AddressOf RestoreTrial
+      m_bSaved = True
+    End If
+    File.Delete(TrialFile)
+    Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("Software\Obvomex", False)
+  End Sub
+
+  Private Sub RestoreTrial(ByVal sender As Object, ByVal e As EventArgs)
+    If m_cSavedTrial IsNot Nothing Then File.WriteAllText(TrialFile, m_cSavedTrial) Else File.Delete(TrialFile)
+  End Sub
+
+  ''' <summary>Shows a new frmMain, answering its start prompts; returns the form and the prompts shown.</summary>
+  Public Function Start(ByRef prompts As List(Of String), ByVal ParamArray answers() As DialogResult) As frmMain
+    Dim frm As frmMain = Nothing
+    prompts = Answering(Sub()
+                          frm = New frmMain()
+                          frm.Show()
+                        End Sub, If(answers.Length = 0, {DialogResult.No}, answers))
+    Return frm
+  End Function
+
+  Public Sub Close(ByVal frm As Form)
+    Run(Sub() frm.Close())
+  End Sub
+
+  ''' <summary>The form GoToForm showed last, other than frmMain.</summary>
+  Public Function Shown() As Form
+    Dim found As Form = Nothing
+    Run(Sub()
+          For Each frm As Form In Application.OpenForms
+            If frm.Visible AndAlso Not TypeOf frm Is frmMain AndAlso frm.GetType().Name <> "MessageBoxForm" Then found = frm
+          Next
+        End Sub)
+    Return found
+  End Function
+
+  ''' <summary>The Computations item of a form with the given text.</summary>
+  Public Function CalcItem(ByVal frm As Form, ByVal cText As String) As MenuItem
+    For Each mi As MenuItem In frm.Menu.MenuItems(0).MenuItems
+      If mi.Text = cText Then Return mi
+    Next
+    Return Nothing
+  End Function
+End Module
