@@ -57,3 +57,21 @@ Public Module Program
     Return Nothing
   End Function
 End Module
+
+Public Module Screens
+  ''' <summary>Starts the program as a new user and opens a screen from the Computations menu.</summary>
+  Public Function OpenScreen(ByVal cItem As String, ByRef frmHome As frmMain) As Form
+    Dim prompts As List(Of String) = Nothing
+    NewUser()
+    Run(Sub() GoToForm(g_iFORM_MAIN))
+    frmHome = Start(prompts)
+    Dim frm As frmMain = frmHome
+    Run(Sub() CalcItem(frm, cItem).PerformClick())
+    Return Shown()
+  End Function
+
+  ''' <summary>Minutes past midnight of a time shown as hhmm, with any day suffix.</summary>
+  Public Function Minutes(ByVal cText As String) As Integer
+    Return CInt(cText.Substring(0, 2)) * 60 + CInt(cText.Substring(2, 2))
+  End Function
+End Module
