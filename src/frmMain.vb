@@ -38,9 +38,8 @@ Partial Public Class frmMain
             If strPRK <> "" Then
                 'Registered version... check key
                 Dim objPKCheck As New clsPKCheck
-                ' The key counts as valid when CheckProductKey returns False, so the Not is what
-                ' selects the registered branch; butRegister_Click uses the same test.
-                If Not objPKCheck.CheckProductKey(strPRK, 1378) Then 'ID = 1378
+                ' CheckProductKey returns True for a valid key; butRegister_Click uses the same test.
+                If objPKCheck.CheckProductKey(strPRK, 1378) Then 'ID = 1378
                     'registered version
                     g_bAppRegistered = True
                     ' A registered copy has no further use for the Register menu item.
@@ -344,7 +343,7 @@ Partial Public Class frmMain
         Dim strPK As String = txtProdKey.Text.Trim
 
         Dim objPKCheck As New clsPKCheck
-        If Not objPKCheck.CheckProductKey(strPK, 1378) Then 'ID = 1378
+        If objPKCheck.CheckProductKey(strPK, 1378) Then 'ID = 1378
             Dim rkMyReg As OpenNETCF.Win32.RegistryKey = OpenNETCF.Win32.Registry.CurrentUser.OpenSubKey("Software\Obvomex\NautCalc", True)
             ' The trimmed text is stored as typed, including any dashes. Main_Load checks that
             ' same string on the next start.

@@ -76,4 +76,44 @@ Public Class MainTests
       Close(frm)
     End Try
   End Sub
+  <Fact>
+  Public Sub MadeUpProductKeyIsRefusedAndTheTrialGoesOn()
+    NewUser()
+    Dim prompts As List(Of String) = Nothing
+    Dim frm As frmMain = Start(prompts, DialogResult.Yes)
+    Try
+      Run(Sub()
+            Assert.True(frm.txtProdKey.Visible)
+            frm.txtProdKey.Text = "ABCDEFGHJKLMNPQRSTUVWXY"
+            Assert.False(frm.butRegister.Enabled)
+            frm.txtProdKey.Text = "ABCDEFGHJKLMNPQRSTUVWXYZ"
+            Assert.True(frm.butRegister.Enabled)
+          End Sub)
+      Dim shown As List(Of String) = Answering(Sub() frm.butRegister.PerformClick(), DialogResult.OK)
+      Assert.Equal({"Registration Key is invalid."}, shown)
+      Run(Sub()
+            Assert.False(frm.lblThanks.Visible)
+            Assert.Contains(frm.mnuCalcs_Register, frm.mnuCalcs.MenuItems.Cast(Of MenuItem))
+            Dim key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Obvomex\NautCalc", True)
+            Assert.Null(key.GetValue("PRK"))
+            key.SetValue("PRK", "ABCDEF-GHJKLM-NPQRST-UVWXYZ")
+            key.Close()
+          End Sub)
+    Finally
+      Close(frm)
+    End Try
+
+    ' A made-up key stored under PRK does not skip the trial at the next start.
+    frm = Start(prompts)
+    Try
+      Assert.Equal(1, prompts.Count)
+      Assert.StartsWith("You have 7 days remaining", prompts(0))
+      Run(Sub()
+            Assert.Contains(frm.mnuCalcs_Register, frm.mnuCalcs.MenuItems.Cast(Of MenuItem))
+            Assert.False(g_bAppRegistered)
+          End Sub)
+    Finally
+      Close(frm)
+    End Try
+  End Sub
 End Class
