@@ -549,7 +549,7 @@ Public Class frmLatLonConv
         SetEditMenus(Me, CType(sender, Control))
     End Sub
 
-    Private Sub Area3_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtLatDeg2.TextChanged, txtLonDeg2.TextChanged, _
+    Private Sub Area3_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtLatDeg3.TextChanged, txtLonDeg3.TextChanged, _
     txtLatMin3.TextChanged, txtLonMin3.TextChanged, txtLatSec3.TextChanged, txtLonSec3.TextChanged
         SetEditMenus(Me, CType(sender, Control))
     End Sub
