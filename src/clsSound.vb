@@ -21,7 +21,7 @@ Public Class clsSound
     End Function
 
     ''' <summary>
-    ''' Play passes these values as literals rather than through this enum.
+    ''' The flags of the device's PlaySound, which Play no longer calls.
     ''' </summary>
     Private Enum Flags
         SND_SYNC = &H0
@@ -49,13 +49,12 @@ Public Class clsSound
     End Sub
 
     Public Sub Play()
+        ' SoundPlayer.Play returns at once while the sound plays, as SND_ASYNC did.
         If Not m_fileName Is Nothing Then
-            ' &H20001 is SND_FILENAME Or SND_ASYNC, so Play returns at once while the file plays.
-            WCE_PlaySound(m_fileName, IntPtr.Zero, &H20001)
+            Call New System.Media.SoundPlayer(m_fileName).Play()
         Else
-            ' &H1 Or &H4 is SND_ASYNC Or SND_MEMORY: the buffer itself holds the sound data, not a
-            ' name.
-            WCE_PlaySoundBytes(m_soundBytes, IntPtr.Zero, &H1 Or &H4)
+            ' The buffer itself holds the sound data, not a name.
+            Call New System.Media.SoundPlayer(New IO.MemoryStream(m_soundBytes)).Play()
         End If
     End Sub
 End Class

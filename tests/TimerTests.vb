@@ -1,0 +1,33 @@
+<Collection("ui")>
+Public Class TimerTests
+
+  <Fact>
+  Public Sub DueAlarmSoundsShowsTheCancelMessageAndAKeyCancelsIt()
+    Dim frmHome As frmMain = Nothing
+    Dim frm As frmTimer = CType(OpenScreen("Chronometer...", frmHome), frmTimer)
+    Try
+      Run(Sub()
+            frm.mnuEdit_Alarm_Set.PerformClick()
+            frm.txtTime.Text = Format(Now.ToUniversalTime.AddMinutes(2), "HHmm")
+            frm.butAlarmSet.PerformClick()
+            Assert.NotEqual("", frm.lblAlarmTime.Text)
+            Assert.False(frm.lblUseButMsg.Visible)
+
+            ' The alarm comes due.
+            frm.GetType().GetField("m_dtAlarmTime", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(frm, Now.ToUniversalTime.AddSeconds(-1))
+            For i As Integer = 1 To 4
+              Calls(frm, "tmr1Sec_Tick", frm.tmr1Sec, EventArgs.Empty)
+            Next
+            Assert.True(frm.lblUseButMsg.Visible)
+            Assert.Equal("Navigator button cancels alarm", frm.lblUseButMsg.Text)
+
+            Calls(frm, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+            Assert.False(frm.lblUseButMsg.Visible)
+            Assert.False(frm.lblAlarm.Visible)
+          End Sub)
+    Finally
+      Run(Sub() frm.mnuEdit_Alarm_Clear.PerformClick())
+      Close(frmHome)
+    End Try
+  End Sub
+End Class
