@@ -6,5 +6,6 @@ dpkg -s fonts-liberation >/dev/null 2>&1 || apt-get install -y fonts-liberation
 dotnet build src/NauticalCalculator.vbproj -nologo -v q
 # The device's Windows folder, where the program keeps its trial start date and reads its help.
 mkdir -p /Windows
+cp src/NautCalcPPCHelp.htm /Windows/
 export MONO_IOMAP=all FONTCONFIG_FILE="$PWD/fonts.conf"
 exec mono src/bin/Debug/net48/NauticalCalculator.exe

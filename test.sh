@@ -6,6 +6,7 @@ if [ -z "${DISPLAY:-}" ]; then exec xvfb-run -a bash "$0" "$@"; fi
 dotnet build tests/NauticalCalculator.Tests.vbproj -nologo -v q
 runner=${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe
 mkdir -p /Windows
+cp src/NautCalcPPCHelp.htm /Windows/
 # Settings go to a registry of their own under a temporary home.
 HOME=$(mktemp -d)
 export HOME MONO_IOMAP=all FONTCONFIG_FILE="$PWD/fonts.conf"
