@@ -290,6 +290,7 @@ Partial Class frmTimer
         Me.Controls.Add(Me.txtTime)
         Me.Controls.Add(Me.lblHeading)
         Me.ClientSize = New System.Drawing.Size(240, 268)
+        Me.KeyPreview = True
         Me.MaximizeBox = False
         Me.Menu = Me.mnuMain
 

@@ -21,7 +21,8 @@ Public Class TimerTests
             Assert.True(frm.lblUseButMsg.Visible)
             Assert.Equal("Navigator button cancels alarm", frm.lblUseButMsg.Text)
 
-            Calls(frm, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+            ' The key reaches the form from whichever control has the focus.
+            Calls(frm, "ProcessKeyPreview", Message.Create(frm.Handle, &H100, New IntPtr(Keys.Enter), IntPtr.Zero))
             Assert.False(frm.lblUseButMsg.Visible)
             Assert.False(frm.lblAlarm.Visible)
           End Sub)
