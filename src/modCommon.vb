@@ -180,66 +180,79 @@ Module modCommon
             m_frmSetDrift = New frmSetDrift
           End If
           m_frmSetDrift.Show()
+          m_frmSetDrift.Activate()
         Case g_iFUNC_CRS_TO_STEER
           If IsNothing(m_frmCrsToSteer) Then
             m_frmCrsToSteer = New frmCrsToSteer
           End If
           m_frmCrsToSteer.Show()
+          m_frmCrsToSteer.Activate()
         Case g_iFUNC_TIME_CONV
           If IsNothing(m_frmTimeConversion) Then
             m_frmTimeConversion = New frmTimeConversion
           End If
           m_frmTimeConversion.Show()
+          m_frmTimeConversion.Activate()
         Case g_iFUNC_DIST_CONV
           If IsNothing(m_frmUnitConversion) Then
             m_frmUnitConversion = New frmUnitConversion
           End If
           m_frmUnitConversion.Show()
+          m_frmUnitConversion.Activate()
         Case g_iFUNC_TWO_COORD
           If IsNothing(m_frmTwoCoord) Then
             m_frmTwoCoord = New frmTwoCoord
           End If
           m_frmTwoCoord.Show()
+          m_frmTwoCoord.Activate()
         Case g_iFUNC_COORD_BRG_DIST
           If IsNothing(m_frmCoordBrgDist) Then
             m_frmCoordBrgDist = New frmCoordBrgDist
           End If
           m_frmCoordBrgDist.Show()
+          m_frmCoordBrgDist.Activate()
         Case g_iFUNC_DIST_HORIZ
           If IsNothing(m_frmDistHoriz) Then
             m_frmDistHoriz = New frmDistHoriz
           End If
           m_frmDistHoriz.Show()
+          m_frmDistHoriz.Activate()
         Case g_iFUNC_DIST_SPEED
           If IsNothing(m_frmDistSpeed) Then
             m_frmDistSpeed = New frmDistSpeed
           End If
           m_frmDistSpeed.Show()
+          m_frmDistSpeed.Activate()
         Case g_iFUNC_ETE_ETA
           If IsNothing(m_frmETEETA) Then
             m_frmETEETA = New frmETEETA
           End If
           m_frmETEETA.Show()
+          m_frmETEETA.Activate()
         Case g_iFUNC_LATLON_CONV
           If IsNothing(m_frmLatLonConv) Then
             m_frmLatLonConv = New frmLatLonConv
           End If
           m_frmLatLonConv.Show()
+          m_frmLatLonConv.Activate()
         Case g_iFUNC_TIMER
           If IsNothing(m_frmTimer) Then
             m_frmTimer = New frmTimer
           End If
           m_frmTimer.Show()
+          m_frmTimer.Activate()
         Case g_iFUNC_RISESET
           If IsNothing(m_frmRiseSet) Then
             m_frmRiseSet = New frmRiseSet
           End If
           m_frmRiseSet.Show()
+          m_frmRiseSet.Activate()
         Case g_iFUNC_MOONPHASE
           If IsNothing(m_frmMoonPhase) Then
             m_frmMoonPhase = New frmMoonPhase
           End If
           m_frmMoonPhase.Show()
+          m_frmMoonPhase.Activate()
         Case g_iFUNC_BEAUFORT
           If IsNothing(g_frmBeaufort) Then
             g_frmBeaufort = New frmBeaufort

@@ -117,3 +117,25 @@ Public Class MainTests
     End Try
   End Sub
 End Class
+
+<Collection("ui")>
+Public Class ScreenSwitchTests
+
+  <Fact>
+  Public Sub ChoosingAnOpenScreenAgainBringsItToTheFront()
+    Dim frmHome As frmMain = Nothing
+    Dim frmSetDrift As Form = OpenScreen("Set and Drift...", frmHome)
+    Try
+      Dim frmTwoCoord As Form = Nothing
+      Run(Sub()
+            CalcItem(frmSetDrift, "Brg/Dist between 2 Coords...").PerformClick()
+            frmTwoCoord = Application.OpenForms.OfType(Of frmTwoCoord).Single()
+          End Sub)
+      Assert.Same(frmTwoCoord, ActiveAfterWait(frmTwoCoord))
+      Run(Sub() CalcItem(frmTwoCoord, "Set and Drift...").PerformClick())
+      Assert.Same(frmSetDrift, ActiveAfterWait(frmSetDrift))
+    Finally
+      Close(frmHome)
+    End Try
+  End Sub
+End Class

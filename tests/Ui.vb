@@ -67,4 +67,14 @@ Public Module Ui
   Public Function Calls(ByVal obj As Object, ByVal name As String, ByVal ParamArray args() As Object) As Object
     Return obj.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(obj, args)
   End Function
+  ''' <summary>The active form, once the window manager has made the given form active or 2 s have passed.</summary>
+  Public Function ActiveAfterWait(ByVal expected As Form) As Form
+    Dim found As Form = Nothing
+    Dim dtEnd As Date = Now.AddSeconds(2)
+    Do
+      Thread.Sleep(50)
+      Run(Sub() found = Form.ActiveForm)
+    Loop Until found Is expected OrElse Now > dtEnd
+    Return found
+  End Function
 End Module
