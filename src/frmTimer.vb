@@ -379,6 +379,8 @@ Public Class frmTimer
             txtTime.Visible = False
             lblStartDateTime.Visible = True
             butTripSet.Visible = False
+            ' The form takes the focus, so that Return reaches OnKeyDown, not the hidden button.
+            Me.Focus()
             butTripNow.Visible = False
             mnuEdit_Trip_Set.Enabled = True
 
@@ -427,6 +429,8 @@ Public Class frmTimer
                 lblAlarmTime.Visible = True
                 butAlarmNow.Visible = False
                 butAlarmSet.Visible = False
+                ' The form takes the focus, so that Return reaches OnKeyDown, not the hidden button.
+                Me.Focus()
                 ' Re-arming clears any earlier cancel so the new alarm can sound.
                 m_bAlarmCanceled = False
 

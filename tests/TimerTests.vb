@@ -9,6 +9,8 @@ Public Class TimerTests
       Run(Sub()
             frm.mnuEdit_Alarm_Set.PerformClick()
             frm.txtTime.Text = Format(Now.ToUniversalTime.AddMinutes(2), "HHmm")
+            ' The Set button takes the focus as the user clicks it.
+            frm.butAlarmSet.Focus()
             frm.butAlarmSet.PerformClick()
             Assert.NotEqual("", frm.lblAlarmTime.Text)
             Assert.False(frm.lblUseButMsg.Visible)
@@ -21,8 +23,12 @@ Public Class TimerTests
             Assert.True(frm.lblUseButMsg.Visible)
             Assert.Equal("Navigator button cancels alarm", frm.lblUseButMsg.Text)
 
-            ' The key reaches the form from whichever control has the focus.
-            Calls(frm, "ProcessKeyPreview", Message.Create(frm.Handle, &H100, New IntPtr(Keys.Enter), IntPtr.Zero))
+            ' Return, as a key press arrives through the message loop, reaches the form even though
+            ' the hidden Set button had the focus.
+            SendKeys.Send("{ENTER}")
+          End Sub)
+      Threading.Thread.Sleep(300)
+      Run(Sub()
             Assert.False(frm.lblUseButMsg.Visible)
             Assert.False(frm.lblAlarm.Visible)
           End Sub)
