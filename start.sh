@@ -7,5 +7,7 @@ dotnet build src/NauticalCalculator.vbproj -nologo -v q
 # The device's Windows folder, where the program keeps its trial start date and reads its help.
 mkdir -p /Windows
 cp src/NautCalcPPCHelp.htm /Windows/
+# The device's registry, where the program keeps its settings, beside the trial start date.
+export MONO_REGISTRY_PATH=/Windows/registry
 export MONO_IOMAP=all FONTCONFIG_FILE="$PWD/fonts.conf"
 exec mono src/bin/Debug/net48/NauticalCalculator.exe

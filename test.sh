@@ -11,9 +11,10 @@ dotnet build tests/NauticalCalculator.Tests.vbproj -nologo -v q
 runner=${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe
 mkdir -p /Windows
 cp src/NautCalcPPCHelp.htm /Windows/
-# Settings go to a registry of their own under a temporary home.
+# Settings go to a registry of their own in a temporary folder.
 HOME=$(mktemp -d)
-export HOME MONO_IOMAP=all FONTCONFIG_FILE="$PWD/fonts.conf"
+MONO_REGISTRY_PATH=$HOME/registry
+export HOME MONO_REGISTRY_PATH MONO_IOMAP=all FONTCONFIG_FILE="$PWD/fonts.conf"
 set +e
 mono "$runner" tests/bin/Debug/net48/NauticalCalculator.Tests.dll -parallel none | tee "$HOME/out.txt"
 rc=${PIPESTATUS[0]}

@@ -1,10 +1,12 @@
 ' Stand-in for OpenNETCF.Win32.Registry and RegistryKey, the Smart Device Framework's registry
-' access on the Pocket PC. It hands on to the framework's Microsoft.Win32 registry, which Mono
-' keeps in files under the user's home, so values survive from one start to the next.
+' access on the Pocket PC. It hands on to the framework's Microsoft.Win32 registry, so values survive
+' from one start to the next. CurrentUser is Mono's LocalMachine store, kept in the folder that
+' MONO_REGISTRY_PATH names, so that the settings and the trial start date in /Windows are one
+' device's state, made and cleared together as on the device.
 Namespace OpenNETCF.Win32
 
   Public NotInheritable Class Registry
-    Public Shared ReadOnly CurrentUser As New RegistryKey(Microsoft.Win32.Registry.CurrentUser)
+    Public Shared ReadOnly CurrentUser As New RegistryKey(Microsoft.Win32.Registry.LocalMachine)
   End Class
 
   Public Class RegistryKey

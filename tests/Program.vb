@@ -17,7 +17,7 @@ Public Module Program
       m_bSaved = True
     End If
     File.Delete(TrialFile)
-    Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("Software\Obvomex", False)
+    Microsoft.Win32.Registry.LocalMachine.DeleteSubKeyTree("Software\Obvomex", False)
   End Sub
 
   Private Sub RestoreTrial(ByVal sender As Object, ByVal e As EventArgs)
