@@ -62,6 +62,9 @@ Public Class DatePickerTests
     Dim frmHome As frmMain = Nothing
     Dim frm As frmETEETA = CType(OpenScreen("ETE and ETA...", frmHome), frmETEETA)
     Try
+      ' Home, a dark scheme, then the screen again, as a user chooses them.
+      Run(Sub() CalcItem(frm, "Home...").PerformClick())
+      ActiveAfterWait(frmHome)
       Run(Sub()
             frmHome.mnuSettings_Color_WB.PerformClick()
             CalcItem(frmHome, "ETE and ETA...").PerformClick()

@@ -6,6 +6,7 @@ Public Class TimerTests
     Dim frmHome As frmMain = Nothing
     Dim frm As frmTimer = CType(OpenScreen("Chronometer...", frmHome), frmTimer)
     Try
+      ActiveAfterWait(frm)
       Run(Sub()
             frm.mnuEdit_Alarm_Set.PerformClick()
             frm.txtTime.Text = Format(Now.ToUniversalTime.AddMinutes(2), "HHmm")

@@ -1,0 +1,159 @@
+''' <summary>
+''' One test for each calculator screen's job: the boxes filled and Compute pressed as a user does,
+''' then the result labels read.
+''' </summary>
+<Collection("ui")>
+Public Class ScreenTests
+
+  <Fact>
+  Public Sub TimeCalcsAddsHoursAndMinutesToA24HourTime()
+    Dim frmHome As frmMain = Nothing
+    Dim frm As frmTimeConversion = CType(OpenScreen("Time Calcs and Conversion...", frmHome), frmTimeConversion)
+    Try
+      Run(Sub()
+            frm.optEntry24Hour.Checked = True
+            frm.optTo24Hour.Checked = True
+            frm.txtHours.Text = "1435"
+            frm.optPlus.Checked = True
+            frm.txtChangeHours.Text = "2"
+            frm.txtChangeMinutes.Text = "40"
+            frm.butCalc.PerformClick()
+            Assert.Equal("1715", frm.lblResultLocal.Text)
+          End Sub)
+    Finally
+      Close(frmHome)
+    End Try
+  End Sub
+
+  <Fact>
+  Public Sub DistanceUnitsConvertsAStatuteMile()
+    Dim frmHome As frmMain = Nothing
+    Dim frm As frmUnitConversion = CType(OpenScreen("Distance Units Conversion...", frmHome), frmUnitConversion)
+    Try
+      Run(Sub()
+            frm.txtDistance.Text = "1"
+            frm.cboFromUnits.SelectedItem = "SM"
+            frm.butCalc.PerformClick()
+            Assert.Equal({"1,760", "5,280", "880"}, {frm.lblYards.Text, frm.lblFeet.Text, frm.lblFathoms.Text})
+          End Sub)
+    Finally
+      Close(frmHome)
+    End Try
+  End Sub
+
+  <Fact>
+  Public Sub BearingAndDistanceBetweenTwoCoordinatesAcrossTheDateLine()
+    Dim frmHome As frmMain = Nothing
+    Dim frm As frmTwoCoord = CType(OpenScreen("Brg/Dist between 2 Coords...", frmHome), frmTwoCoord)
+    Try
+      Run(Sub()
+            frm.txtLatDeg1.Text = "05" : frm.txtLatMin1.Text = "30.000" : frm.cboLat1.SelectedItem = "S"
+            frm.txtLonDeg1.Text = "175" : frm.txtLonMin1.Text = "30.000" : frm.cboLon1.SelectedItem = "E"
+            frm.txtLatDeg2.Text = "12" : frm.txtLatMin2.Text = "45.500" : frm.cboLat2.SelectedItem = "N"
+            frm.txtLonDeg2.Text = "165" : frm.txtLonMin2.Text = "20.000" : frm.cboLon2.SelectedItem = "W"
+            frm.butCalc.PerformClick()
+            Assert.Equal({"046", "1,583.0"}, {frm.lblBrg.Text, frm.lblDst.Text})
+          End Sub)
+    Finally
+      Close(frmHome)
+    End Try
+  End Sub
+
+  <Fact>
+  Public Sub SetAndDriftFromTheSamplesIsPastedIntoCourseToSteer()
+    Dim frmHome As frmMain = Nothing
+    Dim frm As frmSetDrift = CType(OpenScreen("Set and Drift...", frmHome), frmSetDrift)
+    Try
+      Run(Sub()
+            frm.mnuEdit_Samples.PerformClick()
+            frm.butCalc.PerformClick()
+            Assert.Equal({"285", "2.0"}, {frm.lblSet.Text, frm.lblDrift.Text})
+            frm.mnuEdit_CopySetDrift.PerformClick()
+            CalcItem(frm, "Course to Steer...").PerformClick()
+            Dim frmCts As frmCrsToSteer = Application.OpenForms.OfType(Of frmCrsToSteer).Single()
+            frmCts.mnuEdit_PasteSetDrift.PerformClick()
+            Assert.Equal({"285", "2.0"}, {frmCts.txtSet.Text, frmCts.txtDrift.Text})
+          End Sub)
+    Finally
+      Close(frmHome)
+    End Try
+  End Sub
+
+  <Fact>
+  Public Sub CourseToSteerAllowsForTheCurrent()
+    Dim frmHome As frmMain = Nothing
+    Dim frm As frmCrsToSteer = CType(OpenScreen("Course to Steer...", frmHome), frmCrsToSteer)
+    Try
+      Run(Sub()
+            frm.txtCMG.Text = "045"
+            frm.txtSpeed.Text = "6"
+            frm.txtSet.Text = "310"
+            frm.txtDrift.Text = "2.5"
+            frm.butCalc.PerformClick()
+            Assert.Equal({"070", "5.2"}, {frm.lblCTS.Text, frm.lblSMG.Text})
+          End Sub)
+    Finally
+      Close(frmHome)
+    End Try
+  End Sub
+
+  <Fact>
+  Public Sub LatLonFromCoordBearingAndDistance()
+    Dim frmHome As frmMain = Nothing
+    Dim frm As frmCoordBrgDist = CType(OpenScreen("Lat/Lon from Coord/Brg/Dist...", frmHome), frmCoordBrgDist)
+    Try
+      Run(Sub()
+            frm.txtLatDeg1.Text = "50" : frm.txtLatMin1.Text = "00.000" : frm.cboLat1.SelectedItem = "N"
+            frm.txtLonDeg1.Text = "005" : frm.txtLonMin1.Text = "00.000" : frm.cboLon1.SelectedItem = "W"
+            frm.txtBearing.Text = "045"
+            frm.txtDistance.Text = "120"
+            frm.butCalc.PerformClick()
+            Assert.Equal({"N51°23.558", "W002°44.006"}, {frm.lblLat.Text, frm.lblLon.Text})
+          End Sub)
+    Finally
+      Close(frmHome)
+    End Try
+  End Sub
+
+  <Fact>
+  Public Sub DistanceToHorizonAndFeatureInMixedUnits()
+    Dim frmHome As frmMain = Nothing
+    Dim frm As frmDistHoriz = CType(OpenScreen("Distance to Horizon/Feature...", frmHome), frmDistHoriz)
+    Try
+      Run(Sub()
+            frm.txtObsElev.Text = "9"
+            frm.cboElevUnits.SelectedItem = "Feet"
+            frm.txtFeatureHeight.Text = "25"
+            frm.cboFeatureUnits.SelectedItem = "Meters"
+            frm.butCalc.PerformClick()
+            Assert.Equal({"3.51", "14.11"}, {frm.lblDistHor.Text, frm.lblDistFeature.Text})
+          End Sub)
+    Finally
+      Close(frmHome)
+    End Try
+  End Sub
+
+  <Fact>
+  Public Sub DistanceAndSpeedSolvesForEither()
+    Dim frmHome As frmMain = Nothing
+    Dim frm As frmDistSpeed = CType(OpenScreen("Distance and Speed...", frmHome), frmDistSpeed)
+    Try
+      Run(Sub()
+            frm.optDistance.Checked = True
+            frm.txtValue.Text = "6.5"
+            frm.txtHours.Text = "2"
+            frm.txtMinutes.Text = "30"
+            frm.butCalc.PerformClick()
+            Assert.Equal("16.25", frm.lblResults.Text)
+            frm.optSpeed.Checked = True
+            frm.txtValue.Text = "40"
+            frm.txtHours.Text = "5"
+            frm.txtMinutes.Text = "20"
+            frm.butCalc.PerformClick()
+            Assert.Equal("7.5", frm.lblResults.Text)
+          End Sub)
+    Finally
+      Close(frmHome)
+    End Try
+  End Sub
+End Class
