@@ -63,7 +63,10 @@ Public Class DatePickerTests
     Dim frm As frmETEETA = CType(OpenScreen("ETE and ETA...", frmHome), frmETEETA)
     Try
       ' Home, a dark scheme, then the screen again, as a user chooses them.
-      Run(Sub() CalcItem(frm, "Home...").PerformClick())
+      Run(Sub()
+            CalcItem(frm, "Home...").PerformClick()
+            frmHome.Activate()
+          End Sub)
       ActiveAfterWait(frmHome)
       Run(Sub()
             frmHome.mnuSettings_Color_WB.PerformClick()

@@ -16,6 +16,10 @@ Public Module Program
       AddHandler AppDomain.CurrentDomain.ProcessExit, AddressOf RestoreTrial
       m_bSaved = True
     End If
+    ' The screens are hidden first and the focus let go, because a screen writes its settings to
+    ' the key as it deactivates.
+    Run(Sub() GoToForm(g_iFORM_MAIN))
+    ActiveAfterWait(Nothing)
     File.Delete(TrialFile)
     Microsoft.Win32.Registry.LocalMachine.DeleteSubKeyTree("Software\Obvomex", False)
   End Sub
@@ -63,7 +67,6 @@ Public Module Screens
   Public Function OpenScreen(ByVal cItem As String, ByRef frmHome As frmMain) As Form
     Dim prompts As List(Of String) = Nothing
     NewUser()
-    Run(Sub() GoToForm(g_iFORM_MAIN))
     frmHome = Start(prompts)
     Dim frm As frmMain = frmHome
     Run(Sub() CalcItem(frm, cItem).PerformClick())
