@@ -47,9 +47,10 @@ Namespace DateTimePickerControl
       Dim rcDate As Rectangle = ClientRectangle
       rcDate.Width -= SystemInformation.VerticalScrollBarWidth
       rcDate.Inflate(-2, -2)
-      Using brBack As New SolidBrush(BackColor), brFore As New SolidBrush(ForeColor)
+      Using brBack As New SolidBrush(BackColor), brFore As New SolidBrush(ForeColor),
+            sf As New StringFormat With {.LineAlignment = StringAlignment.Center}
         e.Graphics.FillRectangle(brBack, rcDate)
-        e.Graphics.DrawString(Text, Font, brFore, rcDate, New StringFormat With {.LineAlignment = StringAlignment.Center})
+        e.Graphics.DrawString(Text, Font, brFore, rcDate, sf)
       End Using
     End Sub
   End Class
