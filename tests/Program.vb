@@ -13,7 +13,7 @@ Public Module Program
   Public Sub NewUser()
     If Not m_bSaved Then
       If File.Exists(TrialFile) Then m_cSavedTrial = File.ReadAllText(TrialFile)
-      AddHandler AppDomain.CurrentDomain.ProcessExit, AddressOf RestoreTrial
+      AddHandler AppDomain.CurrentDomain.DomainUnload, AddressOf RestoreTrial
       m_bSaved = True
     End If
     ' The screens are hidden first and the focus let go, because a screen writes its settings to
