@@ -9,7 +9,9 @@ Public Class TimerTests
       ActiveAfterWait(frm)
       Run(Sub()
             frm.mnuEdit_Alarm_Set.PerformClick()
-            frm.txtTime.Text = Format(Now.ToUniversalTime.AddMinutes(2), "HHmm")
+            Dim dtAlarm As Date = Now.ToUniversalTime.AddMinutes(2)
+            Field(Of DateTimePickerControl.DatePicker)(frm, "_ctlDatePicker").Value = dtAlarm.Date
+            frm.txtTime.Text = Format(dtAlarm, "HHmm")
             ' The Set button takes the focus as the user clicks it.
             frm.butAlarmSet.Focus()
             frm.butAlarmSet.PerformClick()
