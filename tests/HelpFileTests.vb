@@ -28,3 +28,33 @@ Public Class HelpFileTests
     Next
   End Sub
 End Class
+
+<Collection("ui")>
+Public Class ContextHelpTests
+
+  <Fact>
+  Public Sub F1ShowsTheOpenScreensOwnTopic()
+    Dim frmHome As frmMain = Nothing
+    Dim frm As Form = OpenScreen("Course to Steer...", frmHome)
+    Try
+      ActiveAfterWait(frm)
+      ' F1 is posted as the key press arrives from the display, a WM_KEYDOWN in the message queue:
+      ' Mono's SendKeys sends "{F1}" as the letter P.
+      Run(Sub()
+            Dim xplatui As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI")
+            Dim wmKeyDown As Object = [Enum].ToObject(GetType(Form).Assembly.GetType("System.Windows.Forms.Msg"), &H100)
+            xplatui.GetMethod("PostMessage", BindingFlags.NonPublic Or BindingFlags.Static, Nothing,
+                              {GetType(IntPtr), wmKeyDown.GetType(), GetType(IntPtr), GetType(IntPtr)}, Nothing).
+              Invoke(Nothing, {frm.Handle, wmKeyDown, New IntPtr(Keys.F1), IntPtr.Zero})
+          End Sub)
+      Threading.Thread.Sleep(300)
+      Run(Sub()
+            Dim frmHelp As Form = Application.OpenForms.Cast(Of Form).Single(Function(f) f.Text = "Help")
+            Assert.StartsWith("Course to Steer" & vbCrLf, frmHelp.Controls(0).Text)
+            frmHelp.Close()
+          End Sub)
+    Finally
+      Close(frmHome)
+    End Try
+  End Sub
+End Class

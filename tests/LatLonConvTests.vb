@@ -18,4 +18,24 @@ Public Class LatLonConvTests
       Close(frmHome)
     End Try
   End Sub
+
+  <Fact>
+  Public Sub DegreesMinutesAndSecondsConvertToTheOtherTwoGroups()
+    Dim frmHome As frmMain = Nothing
+    Dim frm As frmLatLonConv = CType(OpenScreen("Lat/Lon Conversion...", frmHome), frmLatLonConv)
+    Try
+      Run(Sub()
+            frm.optArea3.Checked = True
+            frm.txtLatDeg3.Text = "41" : frm.txtLatMin3.Text = "24" : frm.txtLatSec3.Text = "12.2" : frm.cboLat3.SelectedItem = "+/N"
+            frm.txtLonDeg3.Text = "2" : frm.txtLonMin3.Text = "10" : frm.txtLonSec3.Text = "26.5" : frm.cboLon3.SelectedItem = "+/E"
+            frm.butConvert.PerformClick()
+            Assert.StartsWith("41.40338", frm.txtLatDeg1.Text)
+            Assert.Equal("+/N", frm.cboLat1.Text)
+            Assert.Equal("41", frm.txtLatDeg2.Text)
+            Assert.StartsWith("24.2033", frm.txtLatMin2.Text)
+          End Sub)
+    Finally
+      Close(frmHome)
+    End Try
+  End Sub
 End Class

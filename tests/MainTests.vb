@@ -116,6 +116,26 @@ Public Class MainTests
       Close(frm)
     End Try
   End Sub
+
+  <Fact>
+  Public Sub ExpiredTrialSaysSoAndLeavesComputationsDisabled()
+    NewUser()
+    IO.File.WriteAllText(TrialFile, CStr(CalcJD(Today) - 10))
+    Dim prompts As List(Of String) = Nothing
+    Dim frm As frmMain = Start(prompts, DialogResult.OK)
+    Try
+      Assert.Equal(1, prompts.Count)
+      Assert.Contains("trial period has now expired", prompts(0))
+      Run(Sub()
+            Assert.False(frm.mnuCalcs.Enabled)
+            Assert.True(frm.txtProdKey.Visible)
+            Assert.False(frm.butRegLater.Visible)
+          End Sub)
+    Finally
+      Close(frm)
+      IO.File.Delete(TrialFile)
+    End Try
+  End Sub
 End Class
 
 <Collection("ui")>

@@ -156,4 +156,58 @@ Public Class ScreenTests
       Close(frmHome)
     End Try
   End Sub
+
+  <Fact>
+  Public Sub CoordinateCopiedInLatLonConversionPastesIntoLatLonFromCoordBrgDist()
+    Dim frmHome As frmMain = Nothing
+    Dim frm As frmLatLonConv = CType(OpenScreen("Lat/Lon Conversion...", frmHome), frmLatLonConv)
+    Try
+      Run(Sub()
+            frm.optArea2.Checked = True
+            frm.txtLatDeg2.Text = "33" : frm.txtLatMin2.Text = "51.408" : frm.cboLat2.SelectedItem = "-/S"
+            frm.txtLonDeg2.Text = "151" : frm.txtLonMin2.Text = "12.918" : frm.cboLon2.SelectedItem = "+/E"
+            frm.mnuEdit_CopyCoord.PerformClick()
+            CalcItem(frm, "Lat/Lon from Coord/Brg/Dist...").PerformClick()
+            Dim frmCbd As frmCoordBrgDist = Application.OpenForms.OfType(Of frmCoordBrgDist).Single()
+            frmCbd.mnuEdit_PasteCoord.PerformClick()
+            Assert.Equal({"S", "33", "51.40800", "E", "151", "12.91800"},
+                         {frmCbd.cboLat1.Text, frmCbd.txtLatDeg1.Text, frmCbd.txtLatMin1.Text,
+                          frmCbd.cboLon1.Text, frmCbd.txtLonDeg1.Text, frmCbd.txtLonMin1.Text})
+          End Sub)
+    Finally
+      Close(frmHome)
+    End Try
+  End Sub
+
+  <Fact>
+  Public Sub BeaufortShowsTheForceTappedInTheTable()
+    Dim frmHome As frmMain = Nothing
+    Dim frm As frmBeaufort = CType(OpenScreen("Beaufort Scale...", frmHome), frmBeaufort)
+    Try
+      ' A tap in row 4 (y 89 to 101), as the mouse's messages arrive.
+      Run(Sub()
+            For Each iMsg As Integer In {&H201, &H202}
+              Calls(frm, "WndProc", Message.Create(frm.Handle, iMsg, New IntPtr(1), New IntPtr((95 << 16) Or 100)))
+            Next
+            frm.Update()
+            Assert.Equal("Force 4", frm.lblForce.Text)
+            Assert.Equal("Small waves, becoming larger; fairly frequent white horses.", frm.lblCharacteristic.Text)
+          End Sub)
+    Finally
+      Run(Sub() frm.Close())
+      Close(frmHome)
+    End Try
+  End Sub
+
+  <Fact>
+  Public Sub AboutShowsNotRegisteredWithNoKeyStored()
+    Dim frmHome As frmMain = Nothing
+    Dim frm As frmAbout = CType(OpenScreen("About...", frmHome), frmAbout)
+    Try
+      Run(Sub() Assert.Equal("Serial Num: (Not registered)", frm.lblSerialNum.Text))
+    Finally
+      Run(Sub() frm.Close())
+      Close(frmHome)
+    End Try
+  End Sub
 End Class
