@@ -205,6 +205,7 @@ Public Class frmSetDrift
             e.Graphics.DrawLine(pn0, .Left, .Top + .Height, .Left + .Width, .Top + .Height)
         End With
 
+        pn0.Dispose()
         '========================================================================
         '===         Draw rectangles around each text box on the form
         '========================================================================
@@ -231,6 +232,7 @@ Public Class frmSetDrift
         With Me.lblDrift
             e.Graphics.DrawLine(pn0, .Left, .Top + .Height, .Left + .Width, .Top + .Height)
         End With
+        pn0.Dispose()
     End Sub
 
     Private Sub mnuCalcs_TimeConv_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_TimeConv.Click

@@ -73,5 +73,6 @@ Public Class frmAbout
             e.Graphics.DrawRectangle(drawingPen, .Left - 6, .Top - 6, .Width + 12, .Height + 12)
         End With
 
+        drawingPen.Dispose()
     End Sub
 End Class

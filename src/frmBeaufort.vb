@@ -96,6 +96,7 @@ Public Class frmBeaufort
                     e.Graphics.DrawLine(pen, .Left, .Top + .Height, .Left + .Width, .Top + .Height)
                 End With
 
+                pen.Dispose()
                 pen = New Pen(g_clrColourButton)
 
                 With e.Graphics
@@ -164,6 +165,9 @@ Public Class frmBeaufort
 
                     e.Graphics.DrawRectangle(pen, m_rectBorder)
                 End With
+                pen.Dispose()
+                fnt.Dispose()
+                brush.Dispose()
                 Cursor.Current = Cursors.Default
 
             End If
@@ -349,7 +353,9 @@ Public Class frmBeaufort
             ' This joins the marker down to the top of the characteristic border, linking the row
             ' to its description.
             .DrawLine(pen, iLeft, iLine, iLeft, m_rectBorder.Top)
+            .Dispose()
         End With
+        pen.Dispose()
 
     End Sub
 

@@ -247,6 +247,7 @@ Public Class frmCoordBrgDist
             e.Graphics.DrawLine(pen1, .Left, .Top + .Height, .Left + .Width, .Top + .Height)
         End With
 
+        pen1.Dispose()
         ' The same button-colour pen also draws the underlines beneath the two result labels.
         pen1 = New System.Drawing.Pen(g_clrColourButton)
 
@@ -274,6 +275,7 @@ Public Class frmCoordBrgDist
         End With
 
 
+        pen1.Dispose()
     End Sub
 
 #Region " MENU HANDLING "

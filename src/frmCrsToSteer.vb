@@ -35,6 +35,7 @@ Public Class frmCrsToSteer
             e.Graphics.DrawLine(objPen, .Left, .Top + .Height, .Left + .Width, .Top + .Height)
         End With
 
+        objPen.Dispose()
         '/// Drawing boxes round edit controls
         objPen = New Pen(g_clrColourButton)
         If (g_iColourSelectionIndex <> 0) Then      'if not default colours
@@ -58,6 +59,7 @@ Public Class frmCrsToSteer
         With Me.lblSMG
             e.Graphics.DrawLine(objPen, .Left, .Top + .Height, .Left + .Width, .Top + .Height)
         End With
+        objPen.Dispose()
     End Sub
 
 #Region "Menu Event Handlers"
@@ -251,6 +253,10 @@ Public Class frmCrsToSteer
             ' times 2/6 gives 0.0174, and asin gives 1.0°, so CTS = 107.
             dTemp1 = System.Math.Sin((dSet - dCMG) * gdDegreesToRadiansFactor) / gdDegreesToRadiansFactor
             dTemp2 = dDrift / dSpeed * dTemp1
+            ' Past 1 the current across the course is faster than the boat, and no course holds it.
+            If System.Math.Abs(dTemp2 * gdDegreesToRadiansFactor) > 1 Then
+                Err.Raise(100, , "Drift:" & vbCr & "The current is too strong for the planned speed to make good the desired course.")
+            End If
             dCTS = dCMG - System.Math.Asin(dTemp2 * gdDegreesToRadiansFactor) / gdDegreesToRadiansFactor
             ' SMG is the boat speed along the desired track plus the current along it. With the
             ' samples, 6*cos(-1.0°) + 2*cos(177°) = 6.00 - 2.00, which shows as 4.0 knots.

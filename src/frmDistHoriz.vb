@@ -388,6 +388,8 @@ Public Class frmDistHoriz
             .Left + .Width, .Top + .Height)
         End With
 
+        PenForeGround.Dispose()
+        PenButton.Dispose()
     End Sub
 
     Private Sub frmUnitConversion_Activated( _

@@ -195,6 +195,7 @@ Public Class frmDistSpeed
         With lblHeading
             e.Graphics.DrawLine(pPen, .Left, .Top + .Height, .Left + .Width, .Top + .Height)
         End With
+        pPen.Dispose()
         pPen = New Pen(g_clrColourButton)
         ' Index 0 draws no borders round buttons and text boxes.
         If g_iColourSelectionIndex <> 0 Then
@@ -212,6 +213,7 @@ Public Class frmDistSpeed
             e.Graphics.DrawLine(pPen, .Left, .Top + .Height, .Left + .Width, .Top + .Height)
         End With
 
+        pPen.Dispose()
     End Sub
     Private Sub frmDistSpeed_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         ' After the first activation, colours are reapplied only when the global selection has

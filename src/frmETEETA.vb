@@ -232,6 +232,7 @@ Public Class frmETEETA
         With Me.lblHeading
             e.Graphics.DrawLine(penLine, .Left, .Top + .Height, .Left + .Width, .Top + .Height)
         End With
+        penLine.Dispose()
         ' The ETE and ETA underlines use the button colour.
         penLine = New Pen(g_clrColourButton)
         ' Frames are drawn around visible non-label controls only when the colour index is not 0.
@@ -253,6 +254,7 @@ Public Class frmETEETA
         With Me.lblETA
             e.Graphics.DrawLine(penLine, .Left, .Top + .Height, .Left + .Width, .Top + .Height)
         End With
+        penLine.Dispose()
     End Sub
 
     Private Sub frmETEETA_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated

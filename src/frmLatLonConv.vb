@@ -84,6 +84,7 @@ Public Class frmLatLonConv
             .DrawLine(clrPen, iX1, iY2, iX2, iY2)
         End With
 
+        clrPen.Dispose()
         ' Draw line between groups of controls
         clrPen = New Pen(g_clrColourButton)
 
@@ -127,6 +128,7 @@ Public Class frmLatLonConv
 
         End With
 
+        clrPen.Dispose()
     End Sub
 
     ''' <summary>
@@ -709,6 +711,8 @@ Public Class frmLatLonConv
                                     dLatMin = CDbl(Me.txtLatMin2.Text)
                                     If dLatMin < 0 Or dLatMin >= 60 Then
                                         Err.Raise(100, , strErr & "between 0 and 59.999999.")
+                                    ElseIf dLatDeg + (dLatMin / 60) > 90 Then
+                                        Err.Raise(100, , "Latitude Degrees + Minutes cannot be greater than 90.")
                                     ElseIf Me.cboLon2.Text = "" Then
                                         Ctrl = Me.cboLon2
                                         Err.Raise(100, , "A Longitude Hemisphere must be selected.")
@@ -791,6 +795,8 @@ Public Class frmLatLonConv
                                             dLatSec = CDbl(Me.txtLatSec3.Text)
                                             If dLatSec < 0 Or dLatSec >= 60 Then
                                                 Err.Raise(100, , strErr & "between 0 and 59.999999.")
+                                            ElseIf dLatDeg + (dLatMin / 60) + (dLatSec / 3600) > 90 Then
+                                                Err.Raise(100, , "Latitude Degrees + Minutes + Seconds cannot be greater than 90.")
                                             ElseIf Me.cboLon3.Text = "" Then
                                                 Ctrl = Me.cboLon3
                                                 strErr = "A Longitude Hemisphere must be selected."

@@ -282,7 +282,8 @@ Partial Public Class frmMain
             ' The default theme uses AnchorGraphic1.gif and every dark theme uses
             ' AnchorGraphic2.gif. The resource name is prefixed with g_cApp_Name.
             Dim strCILImage As String = ".AnchorGraphic" & IIf(g_iColourSelectionIndex = 0, "1", "2") & ".gif"
-            Dim myImage As New Bitmap(System.Reflection.Assembly.GetExecutingAssembly.GetManifestResourceStream(g_cApp_Name & strCILImage))
+            Dim stmImage As System.IO.Stream = System.Reflection.Assembly.GetExecutingAssembly.GetManifestResourceStream(g_cApp_Name & strCILImage)
+            Dim myImage As New Bitmap(stmImage)
 
             Dim ImageAttr As New Imaging.ImageAttributes
             ' White pixels are drawn as transparent so the graphic blends with any theme
@@ -293,6 +294,9 @@ Partial Public Class frmMain
             Dim iYGap As Integer = lblCopyright.Top - iYTop
             Dim r As New System.Drawing.Rectangle((Me.Width - myImage.Width) / 2, iYTop + (iYGap - myImage.Height) / 2, myImage.Width, myImage.Height)
             e.Graphics.DrawImage(myImage, r, 0, 0, myImage.Width, myImage.Height, GraphicsUnit.Pixel, ImageAttr)
+            ImageAttr.Dispose()
+            myImage.Dispose()
+            stmImage.Dispose()
         End If
         With lblDisclaimer2
             If .Visible Then
@@ -307,6 +311,7 @@ Partial Public Class frmMain
                 End If
             End With
         End If
+        clrPen.Dispose()
     End Sub
 
     Private Sub mnuCalcs_Popup(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs.Popup

@@ -283,6 +283,8 @@ Public Class frmMoonPhase
 
 				' Display the image 
 				e.Graphics.DrawImage(bm, iLeftMargin, iTopMargin)
+				bm.Dispose()
+				manifestStream.Dispose()
 
 				' Set font and colour to display this day
 				If dtCurrent < dtFirst Then
@@ -591,7 +593,7 @@ Public Class frmMoonPhase
 	Private Sub mnuCalcs_DistConv_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_DistConv.Click
 		GoToForm(g_iFUNC_DIST_CONV)
 	End Sub
-	Private Sub mnuCalc_About_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_About.Click
+	Private Sub mnuCalc_About_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 		GoToForm(g_iFORM_ABOUT)
 	End Sub
 	Private Sub mnuCalcs_TwoCoords_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs_TwoCoords.Click
@@ -659,9 +661,9 @@ Public Class frmMoonPhase
 	End Sub
 
 	Private Sub txtYear_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtYear.TextChanged
-		' Only a numeric year clears the error. Paint and the navigation handlers all check this
-		' flag.
-		m_bYearError = Not (IsNumeric(txtYear.Text))
+		' Only a numeric year from 1 to 9999 clears the error. Paint and the navigation handlers all
+		' check this flag.
+		m_bYearError = Not (IsNumeric(txtYear.Text)) OrElse CDbl(txtYear.Text) < 1 OrElse CDbl(txtYear.Text) > 9999
 	End Sub
 
 	Private Sub txtYear_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtYear.GotFocus

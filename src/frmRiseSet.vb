@@ -188,6 +188,7 @@ Partial Public Class frmRiseSet
             e.Graphics.DrawLine(pn, .Left, .Top + .Height, .Left + .Width, .Top + .Height)
         End With
 
+        pn.Dispose()
         pn = New Pen(g_clrColourButton)
         ' Fixed rows 126 and 230 sit just above the "Sun:" and "Moon:" captions at 132 and 234.
         e.Graphics.DrawLine(pn, lblHeading.Left, 126, lblHeading.Left + lblHeading.Width, 126)
@@ -207,6 +208,7 @@ Partial Public Class frmRiseSet
             Next
         End If
 
+        pn.Dispose()
     End Sub
 
 #End Region

@@ -113,6 +113,7 @@ Public Class frmTimeConversion
                 e.Graphics.DrawLine(pn, .Left, .Top + .Height, .Left + .Width, .Top + .Height)
             End With
 
+            pn.Dispose()
             'Draw boxes around controls (if not monochrome)
             pn = New Pen(g_clrColourButton)
             ' When the colour index is 0, no boxes are drawn. The result underlines still use the
@@ -139,6 +140,7 @@ Public Class frmTimeConversion
             With lblResultUTC
                 e.Graphics.DrawLine(pn, .Left, .Top + .Height, .Left + .Width, .Top + .Height)
             End With
+            pn.Dispose()
         End With
     End Sub
 
@@ -162,10 +164,12 @@ Public Class frmTimeConversion
             'Change from 24 hour  to 12 hour entry
             If cboAMPM.Visible = False Then
                 'Check if entered value needs to be split and changed to 12 hour.
-                If Len(txtHours.Text) = 4 Then
-                    ' Only a four-digit 24-hour entry is split. For example, "1435" becomes "2"
-                    ' and "35" PM, and "0005" becomes "12" and "05" AM.
+                If Len(txtHours.Text) >= 3 Then
+                    ' A three- or four-digit 24-hour entry is split. For example, "1435" becomes
+                    ' "2" and "35" PM, "235" becomes "02" and "35" AM, and "0005" becomes "12" and
+                    ' "05" AM.
                     If IsNumeric(txtHours.Text) Then
+                        txtHours.Text = txtHours.Text.PadLeft(4, "0"c)
                         txtMinutes.Text = Mid(txtHours.Text, 3, 2)
                         txtHours.Text = Mid(txtHours.Text, 1, 2)
                         If CDbl(txtHours.Text) >= 12 Then
@@ -193,6 +197,8 @@ Public Class frmTimeConversion
             If cboAMPM.Visible Then
                 'Check if entered value needs to be combined as 24 hour.
                 If IsNumeric(txtHours.Text) And IsNumeric(txtMinutes.Text) Then
+                    ' One-digit minutes are padded, so 2:05 PM gives "1405", not "145".
+                    txtMinutes.Text = txtMinutes.Text.PadLeft(2, "0"c)
                     ' Converts back to 24-hour text, for example 2 PM to "14" and 12 AM to "00". A
                     ' one-digit hour gives three digits, such as "235", which DoCalc still reads
                     ' as 02:35 through the divide by 100.
@@ -249,6 +255,10 @@ Public Class frmTimeConversion
                     If IsNumeric(txtHours.Text) Then
                         Select Case CDbl(txtHours.Text)
                             Case 0 To 2359
+                                ' The last two digits are the minutes, so 1275 or 12.5 is no time.
+                                If CDbl(txtHours.Text) Mod 100 > 59 Or CDbl(txtHours.Text) <> Fix(CDbl(txtHours.Text)) Then
+                                    Err.Raise(100, , "A time must be entered in the range 0000-2359.")
+                                End If
                             Case Else
                                 Err.Raise(100, , "A time must be entered in the range 0000-2359.")
                         End Select

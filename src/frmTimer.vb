@@ -265,6 +265,7 @@ Public Class frmTimer
         ' colour.
         e.Graphics.DrawLine(penDraw, lblHeading.Left, lblHeading.Top + lblHeading.Height, lblHeading.Left + lblHeading.Width, lblHeading.Top + lblHeading.Height)
 
+        penDraw.Dispose()
         penDraw = New Pen(g_clrColourButton)
 
         ' Borders are drawn only for non-zero colour schemes. The same condition nudges the picker
@@ -304,6 +305,7 @@ Public Class frmTimer
             e.Graphics.DrawLine(penDraw, .Left, .Top + .Height, .Left + .Width, .Top + .Height)
         End With
 
+        penDraw.Dispose()
     End Sub
 
     Private Sub frmTimer_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
@@ -517,8 +519,9 @@ Public Class frmTimer
         butTripNow.Visible = True
 
         ' Blanking the elapsed display also disables the elapsed menu while the start is being
-        ' edited.
+        ' edited, and the tick leaves it blank until the start is set.
         lblElapsed.Text = ""
+        m_bElapsedValid = False
 
         mnuEdit_Trip_Set.Enabled = False
 

@@ -154,6 +154,7 @@ Public Class frmTwoCoord
             e.Graphics.DrawLine(myPen, .Left, .Top + .Height, .Left + .Width, .Top + .Height)
         End With
 
+        myPen.Dispose()
         myPen = New Pen(g_clrColourButton)
         ' Control borders are drawn only for a non-default colour scheme. Labels are skipped.
         If g_iColourSelectionIndex <> 0 Then
@@ -178,6 +179,7 @@ Public Class frmTwoCoord
             e.Graphics.DrawLine(myPen, .Left, .Top + .Height, .Left + .Width, .Top + .Height)
         End With
 
+        myPen.Dispose()
     End Sub
 
     Private Sub mnuCalcs_TimeConv_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_TimeConv.Click

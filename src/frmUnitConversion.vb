@@ -176,7 +176,9 @@ Partial Public Class frmUnitConversion
         ClearResults()
         txtDistance.Text = "1"
         ' Index 1 is "SM" in the combo's item order. The text is set first so that the
-        ' SelectedIndexChanged handler sees numeric text and runs the conversion.
+        ' SelectedIndexChanged handler sees numeric text and runs the conversion. An index already
+        ' at 1 raises no change, so the conversion is run here.
+        If cboFromUnits.SelectedIndex = 1 Then DoCalc()
         cboFromUnits.SelectedIndex = 1
     End Sub
 
@@ -261,6 +263,7 @@ Partial Public Class frmUnitConversion
         With lblHeading
             e.Graphics.DrawLine(drawPen, .Left, .Top + .Height, .Left + .Width, .Top + .Height)
         End With
+        drawPen.Dispose()
         drawPen = New Pen(modCommon.g_clrColourButton)
         ' Borders around the input controls are drawn only when the colour selection index is not
         ' 0.
@@ -299,6 +302,7 @@ Partial Public Class frmUnitConversion
         With lblLeagues
             e.Graphics.DrawLine(drawPen, .Left, .Top + .Height, .Left + .Width, .Top + .Height)
         End With
+        drawPen.Dispose()
     End Sub
 
     Private Sub frmUnitConversion_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated

@@ -34,6 +34,16 @@ Public Class LatLonConvTests
             Assert.Equal("41", frm.txtLatDeg2.Text)
             Assert.StartsWith("24.2033", frm.txtLatMin2.Text)
           End Sub)
+      ' A latitude of 90 takes no minutes or seconds past it.
+      Dim shown As List(Of String) = Answering(Sub()
+                                                 frm.txtLatDeg3.Text = "90"
+                                                 frm.butConvert.PerformClick()
+                                                 frm.optArea2.Checked = True
+                                                 frm.txtLatDeg2.Text = "90"
+                                                 frm.butConvert.PerformClick()
+                                               End Sub, DialogResult.OK)
+      Assert.Equal({"Bottom Group:" & vbNewLine & "Latitude Degrees + Minutes + Seconds cannot be greater than 90.",
+                    "Middle Group:" & vbNewLine & "Latitude Degrees + Minutes cannot be greater than 90."}, shown)
     Finally
       Close(frmHome)
     End Try

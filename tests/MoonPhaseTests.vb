@@ -55,7 +55,11 @@ Public Class MoonPhaseTests
             Assert.Equal("1652", frm.txtYear.Text)
             Assert.NotEmpty(Phases(frm, "Curr"))
             Paint(frm)
+            frm.txtYear.Text = "-5"
           End Sub)
+      shown = Answering(Sub() frm.butYearNext.PerformClick(), DialogResult.OK)
+      Assert.Equal({"Year must be a positive numeric value."}, shown)
+      Run(Sub() Paint(frm))
     Finally
       Close(frmHome)
     End Try

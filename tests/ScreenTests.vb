@@ -19,7 +19,19 @@ Public Class ScreenTests
             frm.txtChangeMinutes.Text = "40"
             frm.butCalc.PerformClick()
             Assert.Equal("1715", frm.lblResultLocal.Text)
+
+            ' 2:05 PM goes over to 24-hour entry as 1405, and 235 back as 02:35 AM.
+            frm.optEntry12Hour.Checked = True
+            frm.txtHours.Text = "2" : frm.txtMinutes.Text = "5" : frm.cboAMPM.SelectedIndex = 1
+            frm.optEntry24Hour.Checked = True
+            Assert.Equal("1405", frm.txtHours.Text)
+            frm.txtHours.Text = "235"
+            frm.optEntry12Hour.Checked = True
+            Assert.Equal({"02", "35", "AM"}, {frm.txtHours.Text, frm.txtMinutes.Text, frm.cboAMPM.Text})
+            frm.optEntry24Hour.Checked = True
+            frm.txtHours.Text = "1275"
           End Sub)
+      Assert.Equal({"A time must be entered in the range 0000-2359."}, Answering(Sub() frm.butCalc.PerformClick(), DialogResult.OK))
     Finally
       Close(frmHome)
     End Try
@@ -35,6 +47,9 @@ Public Class ScreenTests
             frm.cboFromUnits.SelectedItem = "SM"
             frm.butCalc.PerformClick()
             Assert.Equal({"1,760", "5,280", "880"}, {frm.lblYards.Text, frm.lblFeet.Text, frm.lblFathoms.Text})
+            ' The samples are 1 SM, with SM already chosen.
+            frm.mnuEdit_Samples.PerformClick()
+            Assert.Equal("1,760", frm.lblYards.Text)
           End Sub)
     Finally
       Close(frmHome)
@@ -91,7 +106,11 @@ Public Class ScreenTests
             frm.txtDrift.Text = "2.5"
             frm.butCalc.PerformClick()
             Assert.Equal({"070", "5.2"}, {frm.lblCTS.Text, frm.lblSMG.Text})
+            frm.txtSpeed.Text = "1"
+            frm.txtSet.Text = "135"
           End Sub)
+      Assert.Equal({"Drift:" & vbCr & "The current is too strong for the planned speed to make good the desired course."},
+                   Answering(Sub() frm.butCalc.PerformClick(), DialogResult.OK))
     Finally
       Close(frmHome)
     End Try

@@ -40,4 +40,31 @@ Public Class TimerTests
       Close(frmHome)
     End Try
   End Sub
+
+  <Fact>
+  Public Sub ElapsedTimeRunsFromTheTripStartAndStaysBlankWhileTheStartIsEdited()
+    Dim frmHome As frmMain = Nothing
+    Dim frm As frmTimer = CType(OpenScreen("Chronometer...", frmHome), frmTimer)
+    Try
+      ActiveAfterWait(frm)
+      Run(Sub()
+            frm.mnuEdit_Elapsed_Reset.PerformClick()
+            Calls(frm, "tmr1Sec_Tick", frm.tmr1Sec, EventArgs.Empty)
+            Assert.NotEqual("", frm.lblElapsed.Text)
+            frm.mnuEdit_Trip_Set.PerformClick()
+            Calls(frm, "tmr1Sec_Tick", frm.tmr1Sec, EventArgs.Empty)
+            Assert.Equal("", frm.lblElapsed.Text)
+
+            Dim dtStart As Date = Now.ToUniversalTime.AddHours(-1)
+            Field(Of DateTimePickerControl.DatePicker)(frm, "_ctlDatePicker").Value = dtStart.Date
+            frm.txtTime.Text = Format(dtStart, "HHmm")
+            frm.butTripSet.PerformClick()
+            Calls(frm, "tmr1Sec_Tick", frm.tmr1Sec, EventArgs.Empty)
+            Assert.InRange(TimeSpan.Parse(frm.lblElapsed.Text).TotalSeconds, 3599, 3601)
+          End Sub)
+    Finally
+      Run(Sub() frm.mnuEdit_Trip_Clear.PerformClick())
+      Close(frmHome)
+    End Try
+  End Sub
 End Class
