@@ -65,79 +65,79 @@ Public Class frmCrsToSteer
 #Region "Menu Event Handlers"
 
     Private Sub mnuCalcs_TimeConv_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_TimeConv.Click
-        GoToForm(0)
+        GoToForm(g_iFUNC_TIME_CONV)
     End Sub
 
     Private Sub mnuCalcs_DistConv_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_DistConv.Click
-        GoToForm(1)
+        GoToForm(g_iFUNC_DIST_CONV)
     End Sub
 
     Private Sub mnuCalcs_TwoCoords_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_TwoCoords.Click
-        GoToForm(2)
+        GoToForm(g_iFUNC_TWO_COORD)
     End Sub
 
     Private Sub mnuCalcs_SetDrift_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_SetDrift.Click
-        GoToForm(3)
+        GoToForm(g_iFUNC_SET_DRIFT)
     End Sub
 
     Private Sub mnuCalcs_CoordBrgDst_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_CoordBrgDst.Click
-        GoToForm(5)
+        GoToForm(g_iFUNC_COORD_BRG_DIST)
     End Sub
 
     Private Sub mnuCalcs_DistHoriz_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_DistHoriz.Click
-        GoToForm(6)
+        GoToForm(g_iFUNC_DIST_HORIZ)
     End Sub
 
     Private Sub mnuCalcs_DistSpeed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_DistSpeed.Click
-        GoToForm(7)
+        GoToForm(g_iFUNC_DIST_SPEED)
     End Sub
 
     Private Sub mnuCalcs_EstTime_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_EstTime.Click
-        GoToForm(8)
+        GoToForm(g_iFUNC_ETE_ETA)
     End Sub
 
     Private Sub mnuCalcs_LatLonConv_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_LatLonConv.Click
-        GoToForm(9)
+        GoToForm(g_iFUNC_LATLON_CONV)
     End Sub
 
     Private Sub mnuCalcs_Timer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_Timer.Click
-        GoToForm(10)
+        GoToForm(g_iFUNC_TIMER)
     End Sub
 
     Private Sub mnuCalcs_RiseSet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_RiseSet.Click
-        GoToForm(11)
+        GoToForm(g_iFUNC_RISESET)
     End Sub
 
     Private Sub mnuCalcs_MoonPhase_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_MoonPhase.Click
-        GoToForm(12)
+        GoToForm(g_iFUNC_MOONPHASE)
     End Sub
 
     Private Sub mnuCalcs_Beaufort_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_Beaufort.Click
-        GoToForm(13)
+        GoToForm(g_iFUNC_BEAUFORT)
     End Sub
 
     Private Sub mnuCalcs_Home_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_Home.Click
-        GoToForm(15)
+        GoToForm(g_iFORM_MAIN)
     End Sub
 
     Private Sub mnuCalcs_About_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_About.Click
-        GoToForm(14)
+        GoToForm(g_iFORM_ABOUT)
     End Sub
 
     Private Sub mnuCut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEdit_Cut.Click
-        DoEditMenus(0)
+        DoEditMenus(g_iEDIT_CUT)
     End Sub
 
     Private Sub mnuCopy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEdit_Copy.Click
-        DoEditMenus(1)
+        DoEditMenus(g_iEDIT_COPY)
     End Sub
 
     Private Sub mnuPaste_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEdit_Paste.Click
-        DoEditMenus(2)
+        DoEditMenus(g_iEDIT_PASTE)
     End Sub
 
     Private Sub mnuClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEdit_Clear.Click
-        DoEditMenus(3)
+        DoEditMenus(g_iEDIT_CLEAR)
     End Sub
 
 #End Region

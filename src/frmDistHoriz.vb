@@ -171,28 +171,28 @@ Public Class frmDistHoriz
             Handles mnuEdit_Cut.Click
 
         ' 0 to 3 select cut, copy, paste and clear for DoEditMenus.
-        DoEditMenus(0)
+        DoEditMenus(g_iEDIT_CUT)
     End Sub
 
     Private Sub mnuCopy_Click(ByVal sender As Object, _
             ByVal e As System.EventArgs) _
             Handles mnuEdit_Copy.Click
 
-        DoEditMenus(1)
+        DoEditMenus(g_iEDIT_COPY)
     End Sub
 
     Private Sub mnuPaste_Click(ByVal sender As Object, _
             ByVal e As System.EventArgs) _
             Handles mnuEdit_Paste.Click
 
-        DoEditMenus(2)
+        DoEditMenus(g_iEDIT_PASTE)
     End Sub
 
     Private Sub mnuClear_Click(ByVal sender As Object, _
             ByVal e As System.EventArgs) _
             Handles mnuEdit_Clear.Click
 
-        DoEditMenus(3)
+        DoEditMenus(g_iEDIT_CLEAR)
     End Sub
 
     Private Sub mnuEdit_Samples_Click(ByVal sender As Object, _
@@ -222,7 +222,7 @@ Public Class frmDistHoriz
             ByVal e As System.EventArgs) _
             Handles mnuCalcs_TimeConv.Click
 
-        GoToForm(0)
+        GoToForm(g_iFUNC_TIME_CONV)
 
     End Sub
 
@@ -230,7 +230,7 @@ Public Class frmDistHoriz
             ByVal e As System.EventArgs) _
             Handles mnuCalcs_DistConv.Click
 
-        GoToForm(1)
+        GoToForm(g_iFUNC_DIST_CONV)
 
     End Sub
 
@@ -238,7 +238,7 @@ Public Class frmDistHoriz
             ByVal e As System.EventArgs) _
             Handles mnuCalcs_TwoCoords.Click
 
-        GoToForm(2)
+        GoToForm(g_iFUNC_TWO_COORD)
 
     End Sub
 
@@ -246,7 +246,7 @@ Public Class frmDistHoriz
             ByVal e As System.EventArgs) _
             Handles mnuCalcs_SetDrift.Click
 
-        GoToForm(3)
+        GoToForm(g_iFUNC_SET_DRIFT)
 
     End Sub
 
@@ -254,7 +254,7 @@ Public Class frmDistHoriz
             ByVal e As System.EventArgs) _
             Handles mnuCalcs_CrsToSteer.Click
 
-        GoToForm(4)
+        GoToForm(g_iFUNC_CRS_TO_STEER)
 
     End Sub
 
@@ -262,7 +262,7 @@ Public Class frmDistHoriz
             ByVal e As System.EventArgs) _
             Handles mnuCalcs_CoordBrgDst.Click
 
-        GoToForm(5)
+        GoToForm(g_iFUNC_COORD_BRG_DIST)
 
     End Sub
 
@@ -271,7 +271,7 @@ Public Class frmDistHoriz
             Handles mnuCalcs_DistHoriz.Click
 
         ' This screen's own entry. It is disabled and checked in the designer.
-        GoToForm(6)
+        GoToForm(g_iFUNC_DIST_HORIZ)
 
     End Sub
 
@@ -279,7 +279,7 @@ Public Class frmDistHoriz
             ByVal e As System.EventArgs) _
             Handles mnuCalcs_DistSpeed.Click
 
-        GoToForm(7)
+        GoToForm(g_iFUNC_DIST_SPEED)
 
     End Sub
 
@@ -287,7 +287,7 @@ Public Class frmDistHoriz
             ByVal e As System.EventArgs) _
             Handles mnuCalcs_EstTime.Click
 
-        GoToForm(8)
+        GoToForm(g_iFUNC_ETE_ETA)
 
     End Sub
 
@@ -295,7 +295,7 @@ Public Class frmDistHoriz
             ByVal e As System.EventArgs) _
             Handles mnuCalcs_LatLonConv.Click
 
-        GoToForm(9)
+        GoToForm(g_iFUNC_LATLON_CONV)
 
     End Sub
 
@@ -303,7 +303,7 @@ Public Class frmDistHoriz
             ByVal e As System.EventArgs) _
             Handles mnuCalcs_Timer.Click
 
-        GoToForm(10)
+        GoToForm(g_iFUNC_TIMER)
 
     End Sub
 
@@ -311,7 +311,7 @@ Public Class frmDistHoriz
             ByVal e As System.EventArgs) _
             Handles mnuCalcs_RiseSet.Click
 
-        GoToForm(11)
+        GoToForm(g_iFUNC_RISESET)
 
     End Sub
 
@@ -319,7 +319,7 @@ Public Class frmDistHoriz
             ByVal e As System.EventArgs) _
             Handles mnuCalcs_MoonPhase.Click
 
-        GoToForm(12)
+        GoToForm(g_iFUNC_MOONPHASE)
 
     End Sub
 
@@ -327,7 +327,7 @@ Public Class frmDistHoriz
             ByVal e As System.EventArgs) _
             Handles mnuCalcs_Beaufort.Click
 
-        GoToForm(13)
+        GoToForm(g_iFUNC_BEAUFORT)
 
     End Sub
 
@@ -336,7 +336,7 @@ Public Class frmDistHoriz
             Handles mnuCalcs_Home.Click
 
         ' Home is 15 and About is 14. These numbers do not follow the menu order.
-        GoToForm(15)
+        GoToForm(g_iFORM_MAIN)
 
     End Sub
 
@@ -344,7 +344,7 @@ Public Class frmDistHoriz
             ByVal e As System.EventArgs) _
             Handles mnuCalcs_About.Click
 
-        GoToForm(14)
+        GoToForm(g_iFORM_ABOUT)
 
     End Sub
 

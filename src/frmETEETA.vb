@@ -139,19 +139,19 @@ Public Class frmETEETA
     End Sub
     Private Sub mnuCut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuEdit_Cut.Click
         ' DoEditMenus takes 0 for cut, 1 for copy, 2 for paste and 3 for clear.
-        DoEditMenus(0)
+        DoEditMenus(g_iEDIT_CUT)
     End Sub
 
     Private Sub mnuCopy_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuEdit_Copy.Click
-        DoEditMenus(1)
+        DoEditMenus(g_iEDIT_COPY)
     End Sub
 
     Private Sub mnuPaste_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuEdit_Paste.Click
-        DoEditMenus(2)
+        DoEditMenus(g_iEDIT_PASTE)
     End Sub
 
     Private Sub mnuClear_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuEdit_Clear.Click
-        DoEditMenus(3)
+        DoEditMenus(g_iEDIT_CLEAR)
     End Sub
 
     Private Sub mnuEdit_Samples_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuEdit_Samples.Click
