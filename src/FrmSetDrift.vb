@@ -537,7 +537,7 @@ Public Class frmSetDrift
             SetColours(Me)
         End If
 
-        HelpEx.SetHelp("\Windows\NautCalcPPCHelp.htm#SetAndDrift")
+        HelpEx.SetHelp(g_cHELP_FNAME & g_cHELP_SETDRIFT)
     End Sub
 
     ''' <summary>

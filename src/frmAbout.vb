@@ -51,7 +51,7 @@ Public Class frmAbout
         End If
         lblSerialNum.Text = "Serial Num: " & cSerialNumber
         Cursor.Current = Cursors.Default
-        HelpEx.SetHelp("\Windows\NautCalcPPCHelp.htm#Main_Contents")
+        HelpEx.SetHelp(g_cHELP_FNAME & g_cHELP_MAIN)
     End Sub
 
     Private Sub frmAbout_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed

@@ -56,7 +56,7 @@ Public Class frmBeaufort
         End If
 
         'set up the help file and topic for this form
-        HelpEx.SetHelp("\Windows\NautCalcPPCHelp.htm#BeaufortScale")
+        HelpEx.SetHelp(g_cHELP_FNAME & g_cHELP_BEAUFORT)
 
     End Sub
 

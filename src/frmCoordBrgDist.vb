@@ -233,7 +233,7 @@ Public Class frmCoordBrgDist
             SetColours(Me)
         End If
 
-        HelpEx.SetHelp("\Windows\NautCalcPPCHelp.htm#LatLonFromCoordBearingDistance")
+        HelpEx.SetHelp(g_cHELP_FNAME & g_cHELP_LATLONFROMCOORD)
 
     End Sub
 

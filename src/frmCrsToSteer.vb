@@ -186,7 +186,7 @@ Public Class frmCrsToSteer
             m_iCurrentColourIndex = g_iColourSelectionIndex
             SetColours(Me)
         End If
-        HelpEx.SetHelp("\Windows\NautCalcPPCHelp.htm#CourseToSteer")
+        HelpEx.SetHelp(g_cHELP_FNAME & g_cHELP_CRSTOSTEER)
     End Sub
 
     Private Sub Menu_CalcsPopup(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCalcs.Popup

@@ -406,9 +406,7 @@ Public Class frmDistHoriz
         End If
 
         'Set the Help URL
-        Dim sHelpUrl As String = "\Windows\NautCalcPPCHelp.htm#" & _
-            "DistanceToHorizonFeature"
-        HelpEx.SetHelp(sHelpUrl)
+        HelpEx.SetHelp(g_cHELP_FNAME & g_cHELP_DISTHORIZ)
 
     End Sub 'frmUnitConversion_Activated
 

@@ -222,7 +222,7 @@ Public Class frmDistSpeed
             m_iCurrentColourIndex = g_iColourSelectionIndex
             SetColours(Me)
         End If
-        HelpEx.SetHelp("\Windows\NautCalcPPCHelp.htm#DistanceAndSpeed")
+        HelpEx.SetHelp(g_cHELP_FNAME & g_cHELP_DISTSPEED)
     End Sub
     Private Sub txtEntry_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtHours.GotFocus, txtMinutes.GotFocus, txtValue.GotFocus
         ' While g_bScreenChanging is set, focus changes leave the edit menus and the input panel

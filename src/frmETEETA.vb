@@ -264,7 +264,7 @@ Public Class frmETEETA
             m_iCurrentColourIndex = g_iColourSelectionIndex
             SetColours(Me)
         End If
-        HelpEx.SetHelp("\Windows\NautCalcPPCHelp.htm#ETEETA")
+        HelpEx.SetHelp(g_cHELP_FNAME & g_cHELP_ETEETA)
     End Sub
 
     Private Sub Menu_Popup(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuEdit.Popup, mnuCalcs.Popup

@@ -61,7 +61,7 @@ Public Class frmLatLonConv
             SetColours(Me)
         End If
 
-        HelpEx.SetHelp("\Windows\NautCalcPPCHelp.htm#LatLonConversion")
+        HelpEx.SetHelp(g_cHELP_FNAME & g_cHELP_LATLONCONV)
     End Sub
 
     ''' <summary>

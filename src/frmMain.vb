@@ -115,7 +115,7 @@ Partial Public Class frmMain
     Private Sub frmMain_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         ' This runs on every activation, so the main help topic is restored when the user returns
         ' from another form.
-        HelpEx.SetHelp("\Windows\NautCalcPPCHelp.htm#Main_Contents")
+        HelpEx.SetHelp(g_cHELP_FNAME & g_cHELP_MAIN)
     End Sub
 
     Private Sub Display(ByVal iShowThis As DisplayMode)

@@ -72,7 +72,7 @@ Public Class frmMoonPhase
 		End If
 
         ' Display help
-        SetHelp("\Windows\NautCalcPPCHelp.htm#MoonPhase")
+        SetHelp(g_cHELP_FNAME & g_cHELP_MOONPHASE)
     End Sub
 
 #End Region

@@ -139,7 +139,7 @@ Partial Public Class frmRiseSet
             SetColours(Me)
         End If
 
-        HelpEx.SetHelp("\Windows\NautCalcPPCHelp.htm#SunMoonRiseSet")
+        HelpEx.SetHelp(g_cHELP_FNAME & g_cHELP_RISESET)
 
     End Sub
     ''' <summary>

@@ -151,7 +151,7 @@ Public Class frmTimeConversion
             m_iCurrentColourIndex = g_iColourSelectionIndex
             SetColours(Me)
         End If
-        HelpEx.SetHelp("\Windows\NautCalcPPCHelp.htm#TimeConversions")
+        HelpEx.SetHelp(g_cHELP_FNAME & g_cHELP_TIMECALC)
     End Sub
 
     ''' <summary>

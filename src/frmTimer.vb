@@ -315,7 +315,7 @@ Public Class frmTimer
             SetColours(Me)
         End If
         m_bFormShowing = True
-        HelpEx.SetHelp("\Windows\NautCalcPPCHelp.htm#Chronometer")
+        HelpEx.SetHelp(g_cHELP_FNAME & g_cHELP_TIMER)
 
     End Sub
 

@@ -465,7 +465,7 @@ Public Class frmTwoCoord
         End If
 
         ' The help topic is reset on every activation so that help opens at this screen's section.
-        HelpEx.SetHelp("\Windows\NautCalcPPCHelp.htm#BearingDistanceBetweenTwoCoordinates")
+        HelpEx.SetHelp(g_cHELP_FNAME & g_cHELP_BRGDST2COORD)
 
     End Sub
 

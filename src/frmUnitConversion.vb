@@ -314,7 +314,7 @@ Partial Public Class frmUnitConversion
             SetColours(Me)
         End If
         'ensure that the right help file is loaded
-        HelpEx.SetHelp("\Windows\NautCalcPPCHelp.htm#DistanceConversion")
+        HelpEx.SetHelp(g_cHELP_FNAME & g_cHELP_UNITCONV)
     End Sub
 
     Private Sub cboFromUnits_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboFromUnits.SelectedIndexChanged
