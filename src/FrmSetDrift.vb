@@ -30,7 +30,7 @@ Public Class frmSetDrift
     ''' </summary>
     Private Sub frmTwoCoord_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Change the caption
-        Me.Text = "Nautical Calculator"
+        Me.Text = g_cAPP_TITLE
 
         'Match the text box heights to the comboboxes
         txtLatDeg1.Height = cboLat1.Height
@@ -70,25 +70,25 @@ Public Class frmSetDrift
 
             ' CheckCoordEntry signals success with an empty string. Any other text is the reason
             ' the entry was rejected.
-            sErr = CheckCoordEntry("Lat", "Deg", txtLatDeg1.Text)
+            sErr = CheckCoordEntry(g_cREG_LAT, "Deg", txtLatDeg1.Text)
             If sErr <> "" Then Err.Raise(100, , "Deduced Reckoning Lat Degrees: " & Chr(13) & Chr(10) & sErr)
-            sErr = CheckCoordEntry("Lat", "Min", txtLatMin1.Text)
+            sErr = CheckCoordEntry(g_cREG_LAT, "Min", txtLatMin1.Text)
             If sErr <> "" Then Err.Raise(100, , "Deduced Reckoning Lat Minutes: " & Chr(13) & Chr(10) & sErr)
             If cboLon1.SelectedIndex = -1 Then Err.Raise(100, , "Deduced Reckoning Lon E/W: " & Chr(13) & Chr(10) & "A selection is required.")
-            sErr = CheckCoordEntry("Lon", "Deg", txtLonDeg1.Text)
+            sErr = CheckCoordEntry(g_cREG_LON, "Deg", txtLonDeg1.Text)
             If sErr <> "" Then Err.Raise(100, , "Deduced Reckoning Lon Degrees: " & Chr(13) & Chr(10) & sErr)
-            sErr = CheckCoordEntry("Lon", "Min", txtLonMin1.Text)
+            sErr = CheckCoordEntry(g_cREG_LON, "Min", txtLonMin1.Text)
             If sErr <> "" Then Err.Raise(100, , "Deduced Reckoning Lon Minutes: " & Chr(13) & Chr(10) & sErr)
 
             If cboLat2.SelectedIndex = -1 Then Err.Raise(100, , "Actual Position Lat N/S: " & Chr(13) & Chr(10) & "A selection is required.")
-            sErr = CheckCoordEntry("Lat", "Deg", txtLatDeg2.Text)
+            sErr = CheckCoordEntry(g_cREG_LAT, "Deg", txtLatDeg2.Text)
             If sErr <> "" Then Err.Raise(100, , "Actual Position Lat Degrees: " & Chr(13) & Chr(10) & sErr)
-            sErr = CheckCoordEntry("Lat", "Min", txtLatMin2.Text)
+            sErr = CheckCoordEntry(g_cREG_LAT, "Min", txtLatMin2.Text)
             If sErr <> "" Then Err.Raise(100, , "Actual Position Lat Minutes: " & Chr(13) & Chr(10) & sErr)
             If cboLon2.SelectedIndex = -1 Then Err.Raise(100, , "Actual Position Lon E/W: " & Chr(13) & Chr(10) & "A selection is required.")
-            sErr = CheckCoordEntry("Lon", "Deg", txtLonDeg2.Text)
+            sErr = CheckCoordEntry(g_cREG_LON, "Deg", txtLonDeg2.Text)
             If sErr <> "" Then Err.Raise(100, , "Actual Position Lon Degrees: " & Chr(13) & Chr(10) & sErr)
-            sErr = CheckCoordEntry("Lon", "Min", txtLonMin2.Text)
+            sErr = CheckCoordEntry(g_cREG_LON, "Min", txtLonMin2.Text)
             If sErr <> "" Then Err.Raise(100, , "Actual Position Lon Minutes: " & Chr(13) & Chr(10) & sErr)
 
             'Check the time

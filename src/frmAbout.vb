@@ -20,8 +20,8 @@ Public Class frmAbout
         Dim reg As OpenNETCF.Win32.RegistryKey
         Dim objPKCheck As clsPKCheck
 
-        Me.Text = "Nautical Calculator"
-        lblAppTitle.Text = "Nautical Calculator"
+        Me.Text = g_cAPP_TITLE
+        lblAppTitle.Text = g_cAPP_TITLE
         If Me.m_iCurrentColourIndex <> g_iColourSelectionIndex Then
             Me.m_iCurrentColourIndex = g_iColourSelectionIndex
             modCommon.SetColours(Me)

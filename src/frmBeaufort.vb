@@ -16,7 +16,7 @@ Public Class frmBeaufort
 
     Private Sub frmBeaufort_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Me.Text = "Nautical Calculator"
+        Me.Text = g_cAPP_TITLE
 
         Dim i As Integer = 0
 
@@ -178,7 +178,7 @@ Public Class frmBeaufort
 
             ' An exception may stop before the cursor is reset at the end of the try block.
             Cursor.Current = Cursors.Default
-            MessageBox.Show(ex.Message, "Nautical Calculator")
+            MessageBox.Show(ex.Message, g_cAPP_TITLE)
 
         End Try
 

@@ -18,7 +18,7 @@ Public Class frmCoordBrgDist
     End Sub
 
     Private Sub frmCoordBrgDist_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.Text = "Nautical Calculator"
+        Me.Text = g_cAPP_TITLE
 
         ' Matching the text boxes to the combo height keeps each coordinate row level.
         txtLatDeg1.Height = cboLat1.Height
@@ -57,15 +57,15 @@ Public Class frmCoordBrgDist
 
             ' Validate the lat/lon entry fields.
             If cboLat1.SelectedIndex = -1 Then Err.Raise(100, , "Origin Lat N/S: " & Chr(13) & Chr(10) & "A selection is required.")
-            cCheckText = CheckCoordEntry("Lat", "Deg", Me.txtLatDeg1.Text)
+            cCheckText = CheckCoordEntry(g_cREG_LAT, "Deg", Me.txtLatDeg1.Text)
             If cCheckText <> "" Then Err.Raise(100, , "Origin Lat Degrees: " & Chr(13) & Chr(10) & cCheckText)
-            cCheckText = CheckCoordEntry("Lat", "Min", Me.txtLatMin1.Text)
+            cCheckText = CheckCoordEntry(g_cREG_LAT, "Min", Me.txtLatMin1.Text)
             If cCheckText <> "" Then Err.Raise(100, , "Origin Lat Minutes: " & Chr(13) & Chr(10) & cCheckText)
 
             If cboLon1.SelectedIndex = -1 Then Err.Raise(100, , "Origin Lon E/W: " & Chr(13) & Chr(10) & "A selection is required.")
-            cCheckText = CheckCoordEntry("Lon", "Deg", Me.txtLonDeg1.Text)
+            cCheckText = CheckCoordEntry(g_cREG_LON, "Deg", Me.txtLonDeg1.Text)
             If cCheckText <> "" Then Err.Raise(100, , "Origin Lon Degrees: " & Chr(13) & Chr(10) & cCheckText)
-            cCheckText = CheckCoordEntry("Lon", "Min", Me.txtLonMin1.Text)
+            cCheckText = CheckCoordEntry(g_cREG_LON, "Min", Me.txtLonMin1.Text)
             If cCheckText <> "" Then Err.Raise(100, , "Origin Lon Minutes: " & Chr(13) & Chr(10) & cCheckText)
 
             ' Validate the Bearing entry field.

@@ -24,7 +24,7 @@ Public Class frmCrsToSteer
     End Sub
 
     Private Sub frmCrsToSteer_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.Text = "Nautical Calculator"
+        Me.Text = g_cAPP_TITLE
     End Sub
 
     Private Sub frmCrsToSteer_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint

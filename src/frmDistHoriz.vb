@@ -12,7 +12,7 @@ Public Class frmDistHoriz
                 Handles MyBase.Load
 
         'Change the text at the top of the screen to a title
-        Me.Text = "Nautical Calculator"
+        Me.Text = g_cAPP_TITLE
 
     End Sub 'frmDistHoriz_Load
 

@@ -10,7 +10,7 @@ Public Class frmDistSpeed
 
     Private Sub frmDistSpeed_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Put these here in case we change the value (heading or text values) in the designer
-        Me.Text = "Nautical Calculator"
+        Me.Text = g_cAPP_TITLE
         ' Setting Checked raises optChoice_CheckedChanged, which fills both captions. The menu
         ' popup depends on lblCaption2 already holding text.
         optDistance.Checked = True

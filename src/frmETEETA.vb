@@ -29,7 +29,7 @@ Public Class frmETEETA
 
 #Region "  Event Handlers  "
     Private Sub frmETEETA_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.Text = "Nautical Calculator"
+        Me.Text = g_cAPP_TITLE
 
         With ctlDatePicker
             .DateFormat = DateTimePickerControl.DateTimePickerFormat.Medium

@@ -27,7 +27,7 @@ Public Class frmLatLonConv
     Private m_bSuppressButtonCheck As Boolean = False ' Stop Clicking of Button completely when Pasting Coords
 
     Private Sub frmLatLonConv_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.Text = "Nautical Calculator"
+        Me.Text = g_cAPP_TITLE
 
         ' Rectify textboxes and combos so they are the same height
         Me.txtLatDeg1.Height = Me.cboLat1.Height

@@ -27,8 +27,8 @@ Partial Public Class frmMain
         Dim iMaxID As Double = 0
         Dim bDisplayDisclaimer As Boolean = False
 
-        Me.Text = "Nautical Calculator"
-        lblAppTitle.Text = "Nautical Calculator"
+        Me.Text = g_cAPP_TITLE
+        lblAppTitle.Text = g_cAPP_TITLE
 
         Dim rkMyReg As OpenNETCF.Win32.RegistryKey = OpenNETCF.Win32.Registry.CurrentUser.OpenSubKey("Software\Obvomex\NautCalc", False)
         If Not IsNothing(rkMyReg) Then
@@ -57,7 +57,7 @@ Partial Public Class frmMain
             End If
 
             ' The value is stored as a string and converted on assignment.
-            iColourIndex = rkMyReg.GetValue("Colours", 0.ToString)
+            iColourIndex = rkMyReg.GetValue(g_cREG_COLOURS, g_iCOLOUR_DEFAULT.ToString)
             If (iColourIndex >= 0) And (iColourIndex <= 3) Then
                 g_iColourSelectionIndex = iColourIndex
             End If
@@ -264,8 +264,8 @@ Partial Public Class frmMain
         mnuSettings_Color.MenuItems(iColourIndex).Checked = True
         g_iColourSelectionIndex = iColourIndex
 
-        Dim rkMyReg As OpenNETCF.Win32.RegistryKey = OpenNETCF.Win32.Registry.CurrentUser.OpenSubKey("Software\Obvomex\NautCalc", True)
-        rkMyReg.SetValue("Colours", g_iColourSelectionIndex.ToString)
+        Dim rkMyReg As OpenNETCF.Win32.RegistryKey = OpenNETCF.Win32.Registry.CurrentUser.OpenSubKey(g_cREGKEY, True)
+        rkMyReg.SetValue(g_cREG_COLOURS, g_iColourSelectionIndex.ToString)
         rkMyReg.Close()
 
         'Need to redraw screen to show button colors

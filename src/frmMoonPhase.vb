@@ -40,7 +40,7 @@ Public Class frmMoonPhase
 	Private Sub frmMoonPhase_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 		' Set the title of the screen
-		Me.Text = "Nautical Calculator"
+		Me.Text = g_cAPP_TITLE
 
 		' Set the control height
         Dim iControlHeight As Integer = cboMonth.Height
@@ -640,7 +640,7 @@ Public Class frmMoonPhase
 #Region "Check the Year"
 	Private Sub CheckYear()
 		If m_bYearError Then
-			MessageBox.Show("Year must be a positive numeric value.", "Nautical Calculator", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
+			MessageBox.Show("Year must be a positive numeric value.", g_cAPP_TITLE, MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
 			' The region starts at m_iTOP so only the calendar is repainted and the selector row
 			' is left alone.
 			Dim rect As New System.Drawing.Rectangle(0, m_iTOP, Me.Width, Me.Height - m_iTOP)
@@ -651,7 +651,7 @@ Public Class frmMoonPhase
 				' The range warning shows once, and again only after a year back inside 1700 to
 				' 2300 clears the flag.
 				If Not (m_bWarningMsgShown) Then
-					MessageBox.Show("Use dates before 1700 or beyond 2300 with caution.", "Nautical Calculator", MessageBoxButtons.OK, MessageBoxIcon.Asterisk, MessageBoxDefaultButton.Button1)
+					MessageBox.Show("Use dates before 1700 or beyond 2300 with caution.", g_cAPP_TITLE, MessageBoxButtons.OK, MessageBoxIcon.Asterisk, MessageBoxDefaultButton.Button1)
 					m_bWarningMsgShown = True
 				End If
 			Else

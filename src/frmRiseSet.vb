@@ -61,17 +61,17 @@ Partial Public Class frmRiseSet
 
     Private Sub frmRiseSet_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Me.Text = "Nautical Calculator"
+        Me.Text = g_cAPP_TITLE
 
         Dim cValue As String
         Dim dValue, dMinutes As Double
         Dim i As Integer
         Dim rk As OpenNETCF.Win32.RegistryKey
 
-        rk = OpenNETCF.Win32.Registry.CurrentUser.OpenSubKey("Software\Obvomex\NautCalc", False)
+        rk = OpenNETCF.Win32.Registry.CurrentUser.OpenSubKey(g_cREGKEY, False)
 
         ' Stored as decimal degrees, negative for S or W; "0" is used when no value is stored.
-        cValue = CStr(rk.GetValue("Lat", "0"))
+        cValue = CStr(rk.GetValue(g_cREG_LAT, "0"))
         dValue = CDbl(cValue)
         ' Item 0 is N, so zero latitude shows as N.
         cboLatNS.SelectedIndex = CInt(IIf(dValue >= 0, 0, 1))
@@ -81,7 +81,7 @@ Partial Public Class frmRiseSet
         txtLatDeg.Text = Fix(dValue).ToString()
         txtLatMin.Text = dMinutes.ToString()
 
-        cValue = CStr(rk.GetValue("Lon", "0"))
+        cValue = CStr(rk.GetValue(g_cREG_LON, "0"))
         dValue = CDbl(cValue)
         ' Items are W then E, so negative longitude selects W and zero shows as E.
         cboLonEW.SelectedIndex = CInt(IIf(dValue < 0, 0, 1))
@@ -90,17 +90,17 @@ Partial Public Class frmRiseSet
         txtLonDeg.Text = Fix(dValue).ToString()
         txtLonMin.Text = dMinutes.ToString()
 
-        cValue = CStr(rk.GetValue("GMT", "True"))
+        cValue = CStr(rk.GetValue(g_cREG_GMT, "True"))
         ' Option Compare Text makes this comparison case-insensitive.
         chkGMT.Checked = CBool(IIf(cValue = "True", True, False))
         ' Runs while m_bSuppress is still True, so it only enables or disables the DST and zone
         ' controls.
         SetGMT()
 
-        cValue = CStr(rk.GetValue("DST", "False"))
+        cValue = CStr(rk.GetValue(g_cREG_DST, "False"))
         chkDST.Checked = CBool(IIf(cValue = "True", True, False))
 
-        cValue = CStr(rk.GetValue("TimeZone", ""))
+        cValue = CStr(rk.GetValue(g_cREG_TZ, ""))
         ' Index 17 is "0 London", used when no zone is stored or the stored text matches no item.
         i = 17
         If cValue <> "" Then
@@ -163,16 +163,16 @@ Partial Public Class frmRiseSet
         If cboLonEW.Text = "W" Then dLon = -dLon
 
         Dim rk As OpenNETCF.Win32.RegistryKey
-        rk = OpenNETCF.Win32.Registry.CurrentUser.OpenSubKey("Software\Obvomex\NautCalc", True)
+        rk = OpenNETCF.Win32.Registry.CurrentUser.OpenSubKey(g_cREGKEY, True)
         With rk
             ' Written with the current culture's ToString so that CDbl in Load reads it back the
             ' same way.
-            .SetValue("Lat", dLat.ToString())
-            .SetValue("Lon", dLon.ToString())
-            .SetValue("GMT", IIf(chkGMT.Checked, "True", "False"))
-            .SetValue("DST", IIf(chkDST.Checked, "True", "False"))
+            .SetValue(g_cREG_LAT, dLat.ToString())
+            .SetValue(g_cREG_LON, dLon.ToString())
+            .SetValue(g_cREG_GMT, IIf(chkGMT.Checked, "True", "False"))
+            .SetValue(g_cREG_DST, IIf(chkDST.Checked, "True", "False"))
             ' The zone is saved by its full item text, which Load matches against the list.
-            .SetValue("TimeZone", cboTimeZone.Text)
+            .SetValue(g_cREG_TZ, cboTimeZone.Text)
             .Close()
         End With
 
@@ -248,18 +248,18 @@ Partial Public Class frmRiseSet
             ' text CheckCoordEntry accepted; a non-empty return is its message.
             If cboLatNS.SelectedIndex = -1 Then Err.Raise(100, , "Lat N/S: " & vbCrLf & _
                     "A selection is required.")
-            cMessageTitle = CheckCoordEntry("Lat", "Deg", txtLatDeg.Text)
+            cMessageTitle = CheckCoordEntry(g_cREG_LAT, "Deg", txtLatDeg.Text)
             If cMessageTitle <> "" Then Err.Raise(100, , "Lat Degrees: " & vbCrLf & _
                     cMessageTitle)
-            cMessageTitle = CheckCoordEntry("Lat", "Min", txtLatMin.Text)
+            cMessageTitle = CheckCoordEntry(g_cREG_LAT, "Min", txtLatMin.Text)
             If cMessageTitle <> "" Then Err.Raise(100, , "Lat Minutes: " & vbCrLf & _
                     cMessageTitle)
             If cboLonEW.SelectedIndex = -1 Then Err.Raise(100, , "Origin Lon E/W: " & vbCrLf & _
                     "A selection is required.")
-            cMessageTitle = CheckCoordEntry("Lon", "Deg", txtLonDeg.Text)
+            cMessageTitle = CheckCoordEntry(g_cREG_LON, "Deg", txtLonDeg.Text)
             If cMessageTitle <> "" Then Err.Raise(100, , "Lon Degrees: " & vbCrLf & _
                     cMessageTitle)
-            cMessageTitle = CheckCoordEntry("Lon", "Min", txtLonMin.Text)
+            cMessageTitle = CheckCoordEntry(g_cREG_LON, "Min", txtLonMin.Text)
             If cMessageTitle <> "" Then Err.Raise(100, , "Lon Minutes: " & vbCrLf & _
                     cMessageTitle)
 

@@ -17,7 +17,7 @@ Public Class frmTimeConversion
     Private m_iCurrentColourIndex As Int32 = -1 'Set to -1 so that it will be sure to refresh when form loads.
 
     Private Sub frmTimeConversion_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.Text = "Nautical Calculator"
+        Me.Text = g_cAPP_TITLE
         'Dimension the controls on forms since CE 3 will help squares things
         txtHours.Height = cboAMPM.Height
         txtMinutes.Height = cboAMPM.Height

@@ -58,7 +58,7 @@ Public Class frmTimer
 
     Private Sub frmTimer_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Me.Text = "Nautical Calculator"
+        Me.Text = g_cAPP_TITLE
 
         ' These lines centre the read-only labels inside the button rows, inset 1 pixel top and
         ' bottom.

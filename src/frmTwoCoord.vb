@@ -3,7 +3,7 @@ Public Class frmTwoCoord
 
     Private Sub frmTwoCoord_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Me.Text = "Nautical Calculator"
+        Me.Text = g_cAPP_TITLE
 
         ' The text boxes take the combo box height so each coordinate row lines up.
         txtLatDeg1.Height = cboLat1.Height
@@ -45,27 +45,27 @@ Public Class frmTwoCoord
             ' hemisphere, degrees, then minutes. The first failure raises and skips the rest, so
             ' only one message appears at a time.
             If cboLat1.SelectedIndex = -1 Then Err.Raise(100, , "Origin Lat N/S: " & vbCrLf & "A selection is required.")
-            sTmp = CheckCoordEntry("Lat", "Deg", txtLatDeg1.Text)
+            sTmp = CheckCoordEntry(g_cREG_LAT, "Deg", txtLatDeg1.Text)
             If sTmp <> "" Then Err.Raise(100, , "Origin Lat Degrees: " & vbCrLf & sTmp)
-            sTmp = CheckCoordEntry("Lat", "Min", txtLatMin1.Text)
+            sTmp = CheckCoordEntry(g_cREG_LAT, "Min", txtLatMin1.Text)
             If sTmp <> "" Then Err.Raise(100, , "Origin Lat Minutes: " & vbCrLf & sTmp)
 
             If cboLon1.SelectedIndex = -1 Then Err.Raise(100, , "Origin Lon E/W: " & vbCrLf & "A selection is required.")
-            sTmp = CheckCoordEntry("Lon", "Deg", txtLonDeg1.Text)
+            sTmp = CheckCoordEntry(g_cREG_LON, "Deg", txtLonDeg1.Text)
             If sTmp <> "" Then Err.Raise(100, , "Origin Lon Degrees: " & vbCrLf & sTmp)
-            sTmp = CheckCoordEntry("Lon", "Min", txtLonMin1.Text)
+            sTmp = CheckCoordEntry(g_cREG_LON, "Min", txtLonMin1.Text)
             If sTmp <> "" Then Err.Raise(100, , "Origin Lon Minutes: " & vbCrLf & sTmp)
 
             If cboLat2.SelectedIndex = -1 Then Err.Raise(100, , "Destination Lat N/S: " & vbCrLf & "A selection is required.")
-            sTmp = CheckCoordEntry("Lat", "Deg", txtLatDeg2.Text)
+            sTmp = CheckCoordEntry(g_cREG_LAT, "Deg", txtLatDeg2.Text)
             If sTmp <> "" Then Err.Raise(100, , "Destination Lat Degrees: " & vbCrLf & sTmp)
-            sTmp = CheckCoordEntry("Lat", "Min", txtLatMin2.Text)
+            sTmp = CheckCoordEntry(g_cREG_LAT, "Min", txtLatMin2.Text)
             If sTmp <> "" Then Err.Raise(100, , "Destination Lat Minutes: " & vbCrLf & sTmp)
 
             If cboLon2.SelectedIndex = -1 Then Err.Raise(100, , "Destination Lon E/W: " & vbCrLf & "A selection is required.")
-            sTmp = CheckCoordEntry("Lon", "Deg", txtLonDeg2.Text)
+            sTmp = CheckCoordEntry(g_cREG_LON, "Deg", txtLonDeg2.Text)
             If sTmp <> "" Then Err.Raise(100, , "Destination Lon Degrees: " & vbCrLf & sTmp)
-            sTmp = CheckCoordEntry("Lon", "Min", txtLonMin2.Text)
+            sTmp = CheckCoordEntry(g_cREG_LON, "Min", txtLonMin2.Text)
             If sTmp <> "" Then Err.Raise(100, , "Destination Lon Minutes: " & vbCrLf & sTmp)
 
             ' The text boxes are converted with CDbl only after every CheckCoordEntry call has

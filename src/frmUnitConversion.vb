@@ -12,7 +12,7 @@ Partial Public Class frmUnitConversion
 
     Private Sub Main_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' DoCalc also uses this title as the caption of its error message box.
-        Me.Text = "Nautical Calculator"
+        Me.Text = g_cAPP_TITLE
     End Sub
 
     Private Sub butCalc_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles butCalc.Click
