@@ -19,7 +19,7 @@ Public Class frmSetDrift
     ''' <summary>
     ''' -1 never matches a real selection index, so the first activation always applies the colours.
     ''' </summary>
-    Private m_iCurrentColourIndex As Integer = -1
+    Private m_iCurrentColourIndex As Integer = g_iCOLOUR_NONE
 
     Private m_bSuppress As Boolean = False
     Private m_bCoordSet1 As Boolean = False
@@ -212,7 +212,7 @@ Public Class frmSetDrift
         pn0 = New Pen(g_clrColourButton)
         ' Outlines are drawn only for colour selections other than 0. Labels are skipped, so only
         ' the input controls and the button get a box.
-        If g_iColourSelectionIndex <> 0 Then
+        If g_iColourSelectionIndex <> g_iCOLOUR_DEFAULT Then
             For Each ctrl As Control In Me.Controls
                 'Ignore all labels
                 If TypeOf ctrl Is Label Then Continue For

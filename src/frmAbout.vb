@@ -7,7 +7,7 @@ Public Class frmAbout
     ''' <summary>
     ''' -1 makes the first Load apply the colour scheme unless the global index is also -1.
     ''' </summary>
-    Private m_iCurrentColourIndex As Integer = -1            'Current colour scheme
+    Private m_iCurrentColourIndex As Integer = g_iCOLOUR_NONE            'Current colour scheme
 
     Public Sub New()
         MyBase.New()

@@ -64,7 +64,7 @@ Public Class frmBeaufort
     ''' <summary>
     ''' -1 never matches a colour index, so the first activation always applies colours.
     ''' </summary>
-    Dim m_iCurrentColourIndex As Integer = -1
+    Dim m_iCurrentColourIndex As Integer = g_iCOLOUR_NONE
 
     Private Sub frmBeaufort_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
 

@@ -5,7 +5,7 @@ Public Class frmCoordBrgDist
     ''' <summary>
     ''' Holds the colour index last applied to this form.
     ''' </summary>
-    Private m_iCurrentColourIndex As Integer = -1
+    Private m_iCurrentColourIndex As Integer = g_iCOLOUR_NONE
     ''' <summary>
     ''' Set while code changes fields, so change handlers neither calculate nor show messages.
     ''' </summary>

@@ -8,7 +8,7 @@ Imports System.Math
 '
 Public Class frmCrsToSteer
 
-    Private m_iCurrentColourIndex As Integer = -1           'Used to track current colours on screen
+    Private m_iCurrentColourIndex As Integer = g_iCOLOUR_NONE           'Used to track current colours on screen
     ''' <summary>
     ''' This is pi/180.
     ''' </summary>
@@ -38,7 +38,7 @@ Public Class frmCrsToSteer
         objPen.Dispose()
         '/// Drawing boxes round edit controls
         objPen = New Pen(g_clrColourButton)
-        If (g_iColourSelectionIndex <> 0) Then      'if not default colours
+        If (g_iColourSelectionIndex <> g_iCOLOUR_DEFAULT) Then      'if not default colours
             Dim objCtrl As System.Windows.Forms.Control
             For Each objCtrl In Me.Controls
                 If Not TypeOf (objCtrl) Is Label Then

@@ -2,7 +2,7 @@ Option Compare Text
 
 Public Class frmDistHoriz
 
-    Private m_iCurrentColourIndex As Integer = -1
+    Private m_iCurrentColourIndex As Integer = g_iCOLOUR_NONE
     Private m_bSuppress As Boolean = False
 
 
@@ -363,7 +363,7 @@ Public Class frmDistHoriz
         PenButton = New Pen(g_clrColourButton)
         ' Boxes around the non-label controls are drawn only when the colour selection index is
         ' not 0. The result underlines below are always drawn.
-        If Not g_iColourSelectionIndex = 0 Then
+        If Not g_iColourSelectionIndex = g_iCOLOUR_DEFAULT Then
 
             For Each ctlControl As Control In Me.Controls
                 If Not TypeOf ctlControl Is Label Then

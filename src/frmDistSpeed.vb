@@ -6,7 +6,7 @@ Public Class frmDistSpeed
     ''' Starts at -1 so the first activation applies the colours whenever the global index is not
     ''' -1.
     ''' </summary>
-    Dim m_iCurrentColourIndex As Int32 = -1    'So that we can tell if the colour has changed
+    Dim m_iCurrentColourIndex As Int32 = g_iCOLOUR_NONE    'So that we can tell if the colour has changed
 
     Private Sub frmDistSpeed_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Put these here in case we change the value (heading or text values) in the designer
@@ -198,7 +198,7 @@ Public Class frmDistSpeed
         pPen.Dispose()
         pPen = New Pen(g_clrColourButton)
         ' Index 0 draws no borders round buttons and text boxes.
-        If g_iColourSelectionIndex <> 0 Then
+        If g_iColourSelectionIndex <> g_iCOLOUR_DEFAULT Then
             Dim Ctl As Windows.Forms.Control
             For Each Ctl In Me.Controls
                 If TypeOf Ctl Is Button Or TypeOf Ctl Is TextBox Then

@@ -7,7 +7,7 @@ Public Class frmETEETA
     ''' <summary>
     ''' Starting at -1 makes sure the first Activated call applies the colours.
     ''' </summary>
-    Private m_iCurrentColourIndex As Integer = -1
+    Private m_iCurrentColourIndex As Integer = g_iCOLOUR_NONE
 
 #End Region
 
@@ -236,7 +236,7 @@ Public Class frmETEETA
         ' The ETE and ETA underlines use the button colour.
         penLine = New Pen(g_clrColourButton)
         ' Frames are drawn around visible non-label controls only when the colour index is not 0.
-        If g_iColourSelectionIndex <> 0 Then
+        If g_iColourSelectionIndex <> g_iCOLOUR_DEFAULT Then
             For Each obj As Control In Me.Controls
                 If Not TypeOf (obj) Is Label Then
                     If (obj.Visible = True) Then

@@ -23,7 +23,7 @@ Public Class frmLatLonConv
     ''' Starts at -1 so the first Activated call applies the colour theme, unless the global index
     ''' is itself -1.
     ''' </summary>
-    Private m_iCurrentColourIndex As Integer = -1
+    Private m_iCurrentColourIndex As Integer = g_iCOLOUR_NONE
     Private m_bSuppressButtonCheck As Boolean = False ' Stop Clicking of Button completely when Pasting Coords
 
     Private Sub frmLatLonConv_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -101,7 +101,7 @@ Public Class frmLatLonConv
         e.Graphics.DrawLine(clrPen, iX1, iY1, iX2, iY1)
 
         ' Draw Boxes for Input Ctonrols
-        If g_iColourSelectionIndex <> 0 Then 'Black and White
+        If g_iColourSelectionIndex <> g_iCOLOUR_DEFAULT Then 'Black and White
             ' Every control that is not a Label or RadioButton gets a box, so the combos and the
             ' Convert button are boxed too.
             For Each ctlItem In Me.Controls

@@ -58,7 +58,7 @@ Partial Public Class frmMain
 
             ' The value is stored as a string and converted on assignment.
             iColourIndex = rkMyReg.GetValue(g_cREG_COLOURS, g_iCOLOUR_DEFAULT.ToString)
-            If (iColourIndex >= 0) And (iColourIndex <= 3) Then
+            If (iColourIndex >= g_iCOLOUR_DEFAULT) And (iColourIndex <= g_iCOLOUR_GREENBLACK) Then
                 g_iColourSelectionIndex = iColourIndex
             End If
             rkMyReg.Close()
@@ -281,7 +281,7 @@ Partial Public Class frmMain
         If m_bFormLoaded Then
             ' The default theme uses AnchorGraphic1.gif and every dark theme uses
             ' AnchorGraphic2.gif. The resource name is prefixed with g_cApp_Name.
-            Dim strCILImage As String = ".AnchorGraphic" & IIf(g_iColourSelectionIndex = 0, "1", "2") & ".gif"
+            Dim strCILImage As String = ".AnchorGraphic" & IIf(g_iColourSelectionIndex = g_iCOLOUR_DEFAULT, "1", "2") & ".gif"
             Dim stmImage As System.IO.Stream = System.Reflection.Assembly.GetExecutingAssembly.GetManifestResourceStream(g_cApp_Name & strCILImage)
             Dim myImage As New Bitmap(stmImage)
 
@@ -304,7 +304,7 @@ Partial Public Class frmMain
             End If
         End With
         ' The extra border around the key box is drawn only for the dark themes.
-        If g_iColourSelectionIndex <> 0 Then
+        If g_iColourSelectionIndex <> g_iCOLOUR_DEFAULT Then
             With txtProdKey
                 If .Visible Then
                     e.Graphics.DrawRectangle(clrPen, .Left - 1, .Top - 1, .Width + 1, .Height + 1)

@@ -16,7 +16,7 @@ Public Class frmMoonPhase
 	''' <summary>
 	''' Starting at -1 means the first Activated always applies the colours.
 	''' </summary>
-	Private m_iCurrentColourIndex As Integer = -1	' Pick up change of colour settings
+	Private m_iCurrentColourIndex As Integer = g_iCOLOUR_NONE	' Pick up change of colour settings
 	''' <summary>
 	''' This stays True until Load has set both month and year, so setting the combo index there
 	''' does not compute phases with an empty year.
@@ -90,7 +90,7 @@ Public Class frmMoonPhase
 		' Draw colour borders under buttons
 		pn = New Pen(g_clrColourButton)
 		' Index 0 draws no button borders.
-		If g_iColourSelectionIndex <> 0 Then
+		If g_iColourSelectionIndex <> g_iCOLOUR_DEFAULT Then
 			Dim iCount As Double
 			For iCount = 1 To 6
                 With CType(Choose(iCount, butMonthPrev, cboMonth, butMonthNext, _

@@ -8,7 +8,7 @@ Partial Public Class frmRiseSet
     ''' Starts at -1 so the first activation applies colours whenever the global selection index
     ''' differs from it.
     ''' </summary>
-    Private m_iCurrentColourIndex As Integer = -1
+    Private m_iCurrentColourIndex As Integer = g_iCOLOUR_NONE
     ''' <summary>
     ''' Starts True so that setting controls during Load runs no calculation and shows no message;
     ''' Load clears it just before its single DoCalc call.
@@ -196,7 +196,7 @@ Partial Public Class frmRiseSet
 
         ' With a colour scheme other than index 0, every non-label control gets a border one pixel
         ' outside its bounds.
-        If g_iColourSelectionIndex <> 0 Then
+        If g_iColourSelectionIndex <> g_iCOLOUR_DEFAULT Then
             Dim OldCtl, NewCtl As Control
             For Each OldCtl In Me.Controls
                 If Not TypeOf OldCtl Is Label Then

@@ -14,7 +14,7 @@ Public Class frmTimeConversion
     ''' Starting at -1 makes the first Activated comparison unequal, so colours are applied on first
     ''' show unless the global index is also -1.
     ''' </summary>
-    Private m_iCurrentColourIndex As Int32 = -1 'Set to -1 so that it will be sure to refresh when form loads.
+    Private m_iCurrentColourIndex As Int32 = g_iCOLOUR_NONE 'Set to -1 so that it will be sure to refresh when form loads.
 
     Private Sub frmTimeConversion_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = g_cAPP_TITLE
@@ -118,7 +118,7 @@ Public Class frmTimeConversion
             pn = New Pen(g_clrColourButton)
             ' When the colour index is 0, no boxes are drawn. The result underlines still use the
             ' button-colour pen set just above.
-            If g_iColourSelectionIndex <> 0 Then
+            If g_iColourSelectionIndex <> g_iCOLOUR_DEFAULT Then
                 ' Boxes are drawn only for visible controls, so the hidden cboAMPM gets none. The
                 ' Invalidate calls after toggling it keep the boxes in step with the layout.
                 For Each ctl In Me.Controls

@@ -27,7 +27,7 @@ Public Class frmTimer
     ''' Starting at -1 forces the first activation to apply colours when the global index is 0 or
     ''' above.
     ''' </summary>
-    Private m_iCurrentColourIndex As Int32 = -1
+    Private m_iCurrentColourIndex As Int32 = g_iCOLOUR_NONE
     Private m_bFormShowing As Boolean = False
     Private m_lDays, m_lHours, m_lMinutes, m_lSeconds, m_lElapsedSecs As Int64
     Private m_datElapsedStart As DateTime
@@ -270,7 +270,7 @@ Public Class frmTimer
 
         ' Borders are drawn only for non-zero colour schemes. The same condition nudges the picker
         ' and txtTime in the Set handlers.
-        If g_iColourSelectionIndex <> 0 Then
+        If g_iColourSelectionIndex <> g_iCOLOUR_DEFAULT Then
             For Each ctlTmp As Control In Me.Controls
                 If Not (TypeOf ctlTmp Is Label) Then
                     If ctlTmp.Visible Then
@@ -502,14 +502,14 @@ Public Class frmTimer
         lblStartDateTime.Visible = False
         With ctlDatePicker
             .Left = lblStartDateTime.Left
-            If g_iColourSelectionIndex <> 0 Then .Left -= 1
+            If g_iColourSelectionIndex <> g_iCOLOUR_DEFAULT Then .Left -= 1
 
             .Top = lblStartDateTime.Top - 1
             .Visible = True
         End With
         With txtTime
             .Left = ctlDatePicker.Left + ctlDatePicker.Width - 2
-            If g_iColourSelectionIndex <> 0 Then .Left += 3
+            If g_iColourSelectionIndex <> g_iCOLOUR_DEFAULT Then .Left += 3
             .Top = lblStartDateTime.Top - 1
             .Visible = True
             .Focus()
@@ -546,14 +546,14 @@ Public Class frmTimer
         lblAlarmTime.Visible = False
         With ctlDatePicker
             .Left = lblAlarmTime.Left
-            If g_iColourSelectionIndex <> 0 Then .Left -= 1
+            If g_iColourSelectionIndex <> g_iCOLOUR_DEFAULT Then .Left -= 1
             .Top = lblAlarmTime.Top - 1
             .Visible = True
         End With
 
         With txtTime
             .Left = ctlDatePicker.Left + ctlDatePicker.Width - 2
-            If g_iColourSelectionIndex <> 0 Then .Left += 3
+            If g_iColourSelectionIndex <> g_iCOLOUR_DEFAULT Then .Left += 3
             .Top = lblAlarmTime.Top - 1
             .Visible = True
             .Focus()

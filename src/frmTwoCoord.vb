@@ -157,7 +157,7 @@ Public Class frmTwoCoord
         myPen.Dispose()
         myPen = New Pen(g_clrColourButton)
         ' Control borders are drawn only for a non-default colour scheme. Labels are skipped.
-        If g_iColourSelectionIndex <> 0 Then
+        If g_iColourSelectionIndex <> g_iCOLOUR_DEFAULT Then
             For Each ctlTmp As Control In Me.Controls
                 If Not TypeOf (ctlTmp) Is Label Then
                     With ctlTmp
@@ -453,7 +453,7 @@ Public Class frmTwoCoord
 
     End Sub
 
-    Private m_iCurrentColourIndex As Integer = -1
+    Private m_iCurrentColourIndex As Integer = g_iCOLOUR_NONE
 
     Private Sub frmTwoCoord_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
 

@@ -3,7 +3,7 @@ Option Explicit On
 
 Partial Public Class frmUnitConversion
 
-    Private m_iCurrentColourIndex As Integer = -1
+    Private m_iCurrentColourIndex As Integer = g_iCOLOUR_NONE
 
     Public Sub New()
         MyBase.New()
@@ -267,7 +267,7 @@ Partial Public Class frmUnitConversion
         drawPen = New Pen(modCommon.g_clrColourButton)
         ' Borders around the input controls are drawn only when the colour selection index is not
         ' 0.
-        If modCommon.g_iColourSelectionIndex <> 0 Then
+        If modCommon.g_iColourSelectionIndex <> g_iCOLOUR_DEFAULT Then
             With txtDistance
                 ' Starting at Left-1 with Width+1 puts a one-pixel frame just outside the control
                 ' on every side.
