@@ -169,18 +169,18 @@ Public Class frmCoordBrgDist
 
             ' Dividing the distance by this value gives the arc in radians. The sample 80.9 nm
             ' gives about 0.0235 rad, and zero distance returns the start point.
-            dDR = dDistance / 3437.7467707852825
+            dDR = dDistance / g_dEARTH_RADIUS_NM
 
-            dLatDeg = dLatDeg * 0.017453292519943295
-            dLonDeg = dLonDeg * 0.017453292519943295
-            dBearing = dBearing * 0.017453292519943295
+            dLatDeg = dLatDeg * g_dDEGREES_TO_RADIANS_FACTOR
+            dLonDeg = dLonDeg * g_dDEGREES_TO_RADIANS_FACTOR
+            dBearing = dBearing * g_dDEGREES_TO_RADIANS_FACTOR
 
             dLat = Math.Asin(Math.Sin(dLatDeg) * Math.Cos(dDR) + Math.Cos(dLatDeg) * Math.Sin(dDR) * Math.Cos(dBearing))
             dLon = Math.Atan2(Math.Sin(dBearing) * Math.Sin(dDR) * Math.Cos(dLatDeg), Math.Cos(dDR) - Math.Sin(dLatDeg) * Math.Sin(dLat))
             dLon = ((dLonDeg - dLon + Math.PI) Mod (2 * Math.PI)) - Math.PI
 
-            dLat = dLat / 0.017453292519943295
-            dLon = dLon / 0.017453292519943295
+            dLat = dLat / g_dDEGREES_TO_RADIANS_FACTOR
+            dLon = dLon / g_dDEGREES_TO_RADIANS_FACTOR
             ' For example, from 179.5W heading west 1 degree, this line gives -180.5 and turns it
             ' into 179.5, which is then shown as E. Going east past 180 already wraps in the Mod.
             If dLon < -180 Then dLon = dLon + 360

@@ -9,10 +9,6 @@ Imports System.Math
 Public Class frmCrsToSteer
 
     Private m_iCurrentColourIndex As Integer = g_iCOLOUR_NONE           'Used to track current colours on screen
-    ''' <summary>
-    ''' This is pi/180.
-    ''' </summary>
-    Private Const gdDegreesToRadiansFactor As Double = 0.017453292519943295
 
     Public Sub New()
         MyBase.New()
@@ -251,17 +247,17 @@ Public Class frmCrsToSteer
             ' The /factor here and the *factor below cancel, so dCTS = CMG - asin(drift/speed *
             ' sin(set - CMG)) in degrees. With the sample values, set - CMG = 177°, sin = 0.0523,
             ' times 2/6 gives 0.0174, and asin gives 1.0°, so CTS = 107.
-            dTemp1 = System.Math.Sin((dSet - dCMG) * gdDegreesToRadiansFactor) / gdDegreesToRadiansFactor
+            dTemp1 = System.Math.Sin((dSet - dCMG) * g_dDEGREES_TO_RADIANS_FACTOR) / g_dDEGREES_TO_RADIANS_FACTOR
             dTemp2 = dDrift / dSpeed * dTemp1
             ' Past 1 the current across the course is faster than the boat, and no course holds it.
-            If System.Math.Abs(dTemp2 * gdDegreesToRadiansFactor) > 1 Then
+            If System.Math.Abs(dTemp2 * g_dDEGREES_TO_RADIANS_FACTOR) > 1 Then
                 Err.Raise(100, , "Drift:" & vbCr & "The current is too strong for the planned speed to make good the desired course.")
             End If
-            dCTS = dCMG - System.Math.Asin(dTemp2 * gdDegreesToRadiansFactor) / gdDegreesToRadiansFactor
+            dCTS = dCMG - System.Math.Asin(dTemp2 * g_dDEGREES_TO_RADIANS_FACTOR) / g_dDEGREES_TO_RADIANS_FACTOR
             ' SMG is the boat speed along the desired track plus the current along it. With the
             ' samples, 6*cos(-1.0°) + 2*cos(177°) = 6.00 - 2.00, which shows as 4.0 knots.
-            dTemp1 = dSpeed * System.Math.Cos((dCTS - dCMG) * gdDegreesToRadiansFactor)
-            dTemp2 = dDrift * System.Math.Cos((dSet - dCMG) * gdDegreesToRadiansFactor)
+            dTemp1 = dSpeed * System.Math.Cos((dCTS - dCMG) * g_dDEGREES_TO_RADIANS_FACTOR)
+            dTemp2 = dDrift * System.Math.Cos((dSet - dCMG) * g_dDEGREES_TO_RADIANS_FACTOR)
             dSMG = dTemp1 + dTemp2
             'Keep the course in the range 0 to 359.
             If dCTS < 0 Then dCTS = dCTS + 360

@@ -51,70 +51,70 @@ Partial Public Class frmUnitConversion
                 Case "NM"
                     dblNM = dblEntry
                     'conversion factors
-                    dblSM = dblEntry * 0.000621504039776259 / 0.000539665407447383
+                    dblSM = dblEntry * g_dFACTOR_SM / g_dFACTOR_NM
                     ' Each factor is how many of the target unit make one meter, so any conversion
                     ' is entry * (target per meter) / (source per meter). Here 1 NM = 1 /
                     ' 0.000539665407447383 = 1853 meters.
-                    dblMeters = dblEntry * 1 / 0.000539665407447383
-                    dblYards = dblEntry * 1.09361329833771 / 0.000539665407447383
-                    dblFeet = dblEntry * 3.28083989501312 / 0.000539665407447383
-                    dblFathoms = dblEntry * 0.546805453181423 / 0.000539665407447383
-                    dblLeagues = dblEntry * 0.00018 / 0.000539665407447383
+                    dblMeters = dblEntry * g_dFACTOR_METERS / g_dFACTOR_NM
+                    dblYards = dblEntry * g_dFACTOR_YARDS / g_dFACTOR_NM
+                    dblFeet = dblEntry * g_dFACTOR_FEET / g_dFACTOR_NM
+                    dblFathoms = dblEntry * g_dFACTOR_FATHOMS / g_dFACTOR_NM
+                    dblLeagues = dblEntry * g_dFACTOR_LEAGUES / g_dFACTOR_NM
                 Case "SM"
                     'conversion factors
-                    dblNM = dblEntry * 0.000539665407447383 / 0.000621504039776259
+                    dblNM = dblEntry * g_dFACTOR_NM / g_dFACTOR_SM
                     dblSM = dblEntry
-                    dblMeters = dblEntry * 1 / 0.000621504039776259
+                    dblMeters = dblEntry * g_dFACTOR_METERS / g_dFACTOR_SM
                     ' Statute miles, yards, feet and fathoms use exact whole-number ratios (1760,
                     ' 5280, 880, 3, 2, 6) instead of the per-meter factors.
                     dblYards = dblEntry * 1760
                     dblFeet = dblEntry * 5280
                     dblFathoms = dblEntry * 880
-                    dblLeagues = dblEntry * 0.00018 / 0.000621504039776259
+                    dblLeagues = dblEntry * g_dFACTOR_LEAGUES / g_dFACTOR_SM
                 Case "Meters"
                     'conversion factors
-                    dblNM = dblEntry * 0.000539665407447383 / 1
-                    dblSM = dblEntry * 0.000621504039776259 / 1
+                    dblNM = dblEntry * g_dFACTOR_NM / g_dFACTOR_METERS
+                    dblSM = dblEntry * g_dFACTOR_SM / g_dFACTOR_METERS
                     dblMeters = dblEntry
-                    dblYards = dblEntry * 1.09361329833771 / 1
-                    dblFeet = dblEntry * 3.28083989501312 / 1
-                    dblFathoms = dblEntry * 0.546805453181423 / 1
-                    dblLeagues = dblEntry * 0.00018 / 1
+                    dblYards = dblEntry * g_dFACTOR_YARDS / g_dFACTOR_METERS
+                    dblFeet = dblEntry * g_dFACTOR_FEET / g_dFACTOR_METERS
+                    dblFathoms = dblEntry * g_dFACTOR_FATHOMS / g_dFACTOR_METERS
+                    dblLeagues = dblEntry * g_dFACTOR_LEAGUES / g_dFACTOR_METERS
                 Case "Yards"
                     'conversion factors
-                    dblNM = dblEntry * 0.000539665407447383 / 1.09361329833771
+                    dblNM = dblEntry * g_dFACTOR_NM / g_dFACTOR_YARDS
                     dblSM = dblEntry / 1760
-                    dblMeters = dblEntry * 1 / 1.09361329833771
+                    dblMeters = dblEntry * g_dFACTOR_METERS / g_dFACTOR_YARDS
                     dblYards = dblEntry
                     dblFeet = dblEntry * 3
                     dblFathoms = dblEntry / 2
-                    dblLeagues = dblEntry * 0.00018 / 1.09361329833771
+                    dblLeagues = dblEntry * g_dFACTOR_LEAGUES / g_dFACTOR_YARDS
                 Case "Feet"
                     'conversion factors
-                    dblNM = dblEntry * 0.000539665407447383 / 3.28083989501312
+                    dblNM = dblEntry * g_dFACTOR_NM / g_dFACTOR_FEET
                     dblSM = dblEntry / 5280
-                    dblMeters = dblEntry * 1 / 3.28083989501312
+                    dblMeters = dblEntry * g_dFACTOR_METERS / g_dFACTOR_FEET
                     dblYards = dblEntry / 3
                     dblFeet = dblEntry
                     dblFathoms = dblEntry / 6
-                    dblLeagues = dblEntry * 0.00018 / 3.28083989501312
+                    dblLeagues = dblEntry * g_dFACTOR_LEAGUES / g_dFACTOR_FEET
                 Case "Fathoms"
                     'conversion factors
-                    dblNM = dblEntry * 0.000539665407447383 / 0.546805453181423
+                    dblNM = dblEntry * g_dFACTOR_NM / g_dFACTOR_FATHOMS
                     dblSM = dblEntry / 880
-                    dblMeters = dblEntry * 1 / 0.546805453181423
+                    dblMeters = dblEntry * g_dFACTOR_METERS / g_dFACTOR_FATHOMS
                     dblYards = dblEntry * 2
                     dblFeet = dblEntry * 6
                     dblFathoms = dblEntry
-                    dblLeagues = dblEntry * 0.00018 / 0.546805453181423
+                    dblLeagues = dblEntry * g_dFACTOR_LEAGUES / g_dFACTOR_FATHOMS
                 ' Leagues are 0.00018 per meter, so 1 league = 1 / 0.00018 = 5555.56 meters.
                 Case "Leagues"
-                    dblNM = dblEntry * 0.000539665407447383 / 0.00018
-                    dblSM = dblEntry * 0.000621504039776259 / 0.00018
-                    dblMeters = dblEntry * 1 / 0.00018
-                    dblYards = dblEntry * 1.09361329833771 / 0.00018
-                    dblFeet = dblEntry * 3.28083989501312 / 0.00018
-                    dblFathoms = dblEntry * 0.546805453181423 / 0.00018
+                    dblNM = dblEntry * g_dFACTOR_NM / g_dFACTOR_LEAGUES
+                    dblSM = dblEntry * g_dFACTOR_SM / g_dFACTOR_LEAGUES
+                    dblMeters = dblEntry * g_dFACTOR_METERS / g_dFACTOR_LEAGUES
+                    dblYards = dblEntry * g_dFACTOR_YARDS / g_dFACTOR_LEAGUES
+                    dblFeet = dblEntry * g_dFACTOR_FEET / g_dFACTOR_LEAGUES
+                    dblFathoms = dblEntry * g_dFACTOR_FATHOMS / g_dFACTOR_LEAGUES
                     dblLeagues = dblEntry
             End Select
             'results
