@@ -28,7 +28,7 @@ Public Class frmSetDrift
     ''' <summary>
     ''' Text boxes are sized to the combo height so each coordinate row lines up.
     ''' </summary>
-    Private Sub frmTwoCoord_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSetDrift_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Change the caption
         Me.Text = g_cAPP_TITLE
 
@@ -196,7 +196,7 @@ Public Class frmSetDrift
     ''' The heading underline uses the foreground colour. Control outlines and the result underlines
     ''' use the button colour.
     ''' </summary>
-    Private Sub frmTwoCoord_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
+    Private Sub frmSetDrift_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         '========================================================================
         '===         Draw a line under the heading label (the title)
         '========================================================================
@@ -531,7 +531,7 @@ Public Class frmSetDrift
     ''' Colours are reapplied only when the global selection has changed since this form last
     ''' applied them. The initial -1 forces the first activation to apply them.
     ''' </summary>
-    Private Sub frmTwoCoord_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub frmSetDrift_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         If m_iCurrentColourIndex <> g_iColourSelectionIndex Then
             m_iCurrentColourIndex = g_iColourSelectionIndex
             SetColours(Me)

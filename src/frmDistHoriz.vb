@@ -349,7 +349,7 @@ Public Class frmDistHoriz
     End Sub
 
 
-    Private Sub frmUnitConv_Paint(sender As Object, e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
+    Private Sub frmDistHoriz_Paint(sender As Object, e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Dim PenForeGround As New Pen(g_clrColourForeGround)
         Dim PenButton As Pen
 
@@ -392,7 +392,7 @@ Public Class frmDistHoriz
         PenButton.Dispose()
     End Sub
 
-    Private Sub frmUnitConversion_Activated( _
+    Private Sub frmDistHoriz_Activated( _
             ByVal sender As Object, _
             ByVal e As System.EventArgs) _
             Handles Me.Activated
@@ -408,7 +408,7 @@ Public Class frmDistHoriz
         'Set the Help URL
         HelpEx.SetHelp(g_cHELP_FNAME & g_cHELP_DISTHORIZ)
 
-    End Sub 'frmUnitConversion_Activated
+    End Sub 'frmDistHoriz_Activated
 
     Private Sub cboUnits_SelectedIndexChanged(ByVal sender As Object, _
             ByVal e As System.EventArgs) _

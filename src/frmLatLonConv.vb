@@ -53,7 +53,7 @@ Public Class frmLatLonConv
     ''' Colours are reapplied only when the global selection has changed since this form was last
     ''' activated. The help topic is set again on every activation.
     ''' </summary>
-    Private Sub frmCoordBrgDist_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub frmLatLonConv_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
 
         ' Set colour theme
         If Not m_iCurrentColourIndex = g_iColourSelectionIndex Then
@@ -69,7 +69,7 @@ Public Class frmLatLonConv
     ''' and a connector line. iX2 is set from the heading here and reused by the separators, so this
     ''' block must run first.
     ''' </summary>
-    Private Sub frmAbout_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
+    Private Sub frmLatLonConv_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
 
         Dim clrPen As New Pen(g_clrColourForeGround)
         Dim iX1, iY1, iX2, iY2 As Integer

@@ -188,7 +188,7 @@ Partial Public Class frmMain
         GoToForm(g_iFUNC_DIST_CONV)
     End Sub
 
-    Private Sub mnuCalc_About_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_About.Click
+    Private Sub mnuCalcs_About_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCalcs_About.Click
         GoToForm(g_iFORM_ABOUT)
     End Sub
 
@@ -327,12 +327,12 @@ Partial Public Class frmMain
         HelpEx.Exit()
     End Sub
 
-    Private Sub txtActivate_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtProdKey.GotFocus
+    Private Sub txtProdKey_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtProdKey.GotFocus
         ' The on-screen keyboard is enabled only while the key box has focus.
         inpSIP.Enabled = True
     End Sub
 
-    Private Sub txtActivate_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtProdKey.LostFocus
+    Private Sub txtProdKey_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtProdKey.LostFocus
         inpSIP.Enabled = False
     End Sub
 

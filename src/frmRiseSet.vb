@@ -229,7 +229,7 @@ Partial Public Class frmRiseSet
     ''' </summary>
     Private Function DoCalc() As Boolean
 
-        Dim cMessageTitle As String = ""
+        Dim cCheckText As String = ""
         Dim bOK As Boolean = False
 
         Try
@@ -248,20 +248,20 @@ Partial Public Class frmRiseSet
             ' text CheckCoordEntry accepted; a non-empty return is its message.
             If cboLatNS.SelectedIndex = -1 Then Err.Raise(100, , "Lat N/S: " & vbCrLf & _
                     "A selection is required.")
-            cMessageTitle = CheckCoordEntry(g_cREG_LAT, "Deg", txtLatDeg.Text)
-            If cMessageTitle <> "" Then Err.Raise(100, , "Lat Degrees: " & vbCrLf & _
-                    cMessageTitle)
-            cMessageTitle = CheckCoordEntry(g_cREG_LAT, "Min", txtLatMin.Text)
-            If cMessageTitle <> "" Then Err.Raise(100, , "Lat Minutes: " & vbCrLf & _
-                    cMessageTitle)
+            cCheckText = CheckCoordEntry(g_cREG_LAT, "Deg", txtLatDeg.Text)
+            If cCheckText <> "" Then Err.Raise(100, , "Lat Degrees: " & vbCrLf & _
+                    cCheckText)
+            cCheckText = CheckCoordEntry(g_cREG_LAT, "Min", txtLatMin.Text)
+            If cCheckText <> "" Then Err.Raise(100, , "Lat Minutes: " & vbCrLf & _
+                    cCheckText)
             If cboLonEW.SelectedIndex = -1 Then Err.Raise(100, , "Origin Lon E/W: " & vbCrLf & _
                     "A selection is required.")
-            cMessageTitle = CheckCoordEntry(g_cREG_LON, "Deg", txtLonDeg.Text)
-            If cMessageTitle <> "" Then Err.Raise(100, , "Lon Degrees: " & vbCrLf & _
-                    cMessageTitle)
-            cMessageTitle = CheckCoordEntry(g_cREG_LON, "Min", txtLonMin.Text)
-            If cMessageTitle <> "" Then Err.Raise(100, , "Lon Minutes: " & vbCrLf & _
-                    cMessageTitle)
+            cCheckText = CheckCoordEntry(g_cREG_LON, "Deg", txtLonDeg.Text)
+            If cCheckText <> "" Then Err.Raise(100, , "Lon Degrees: " & vbCrLf & _
+                    cCheckText)
+            cCheckText = CheckCoordEntry(g_cREG_LON, "Min", txtLonMin.Text)
+            If cCheckText <> "" Then Err.Raise(100, , "Lon Minutes: " & vbCrLf & _
+                    cCheckText)
 
             ' e.g. 18 and 29.242 give 18.48737, negated for S.
             Dim dLat As Double = CDbl(txtLatDeg.Text) + CDbl(txtLatMin.Text) / 60.0

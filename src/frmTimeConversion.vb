@@ -103,7 +103,7 @@ Public Class frmTimeConversion
     End Sub
 
 #End Region
-    Private Sub frmUnitConv_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
+    Private Sub frmTimeConversion_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
 
         With e
             Dim pn As New Pen(g_clrColourForeGround)

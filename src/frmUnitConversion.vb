@@ -10,7 +10,7 @@ Partial Public Class frmUnitConversion
         InitializeComponent()
     End Sub
 
-    Private Sub Main_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmUnitConversion_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' DoCalc also uses this title as the caption of its error message box.
         Me.Text = g_cAPP_TITLE
     End Sub
