@@ -193,7 +193,7 @@ Public Class frmCrsToSteer
         mnuEdit_PasteSetDrift.Enabled = g_setdriftClipboard.bValid      'is there a set and drift clipboard?
         ' Because any edit clears lblCTS, the Copy CTS and Copy SMG items stay disabled until
         ' Compute succeeds again.
-        mnuEdit_CopyCTS.Enabled = CBool(IIf(lblCTS.Text = "", False, True))
+        mnuEdit_CopyCTS.Enabled = lblCTS.Text <> ""
         mnuEdit_CopySMG.Enabled = mnuEdit_CopyCTS.Enabled
         inpSIP.Enabled = False           'hide Software Input Panel if open
 

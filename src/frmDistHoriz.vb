@@ -438,7 +438,7 @@ Public Class frmDistHoriz
         ' Both results are set and cleared together, so checking the horizon label covers both
         ' copy items.
         mnuEdit_CopyDistHoriz.Enabled = _
-            CBool(IIf(lblDistHor.Text = "", False, True))
+            lblDistHor.Text <> ""
 
         mnuEdit_CopyDistFeature.Enabled = mnuEdit_CopyDistHoriz.Enabled
 

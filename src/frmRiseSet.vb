@@ -92,13 +92,13 @@ Partial Public Class frmRiseSet
 
         cValue = CStr(rk.GetValue(g_cREG_GMT, "True"))
         ' Option Compare Text makes this comparison case-insensitive.
-        chkGMT.Checked = CBool(IIf(cValue = "True", True, False))
+        chkGMT.Checked = (cValue = "True")
         ' Runs while m_bSuppress is still True, so it only enables or disables the DST and zone
         ' controls.
         SetGMT()
 
         cValue = CStr(rk.GetValue(g_cREG_DST, "False"))
-        chkDST.Checked = CBool(IIf(cValue = "True", True, False))
+        chkDST.Checked = (cValue = "True")
 
         cValue = CStr(rk.GetValue(g_cREG_TZ, ""))
         ' Index 17 is "0 London", used when no zone is stored or the stored text matches no item.

@@ -327,7 +327,7 @@ Partial Public Class frmUnitConversion
         ' lblNM alone decides whether all four copy items are enabled. DoCalc fills every result
         ' label and ClearResults empties every one, so all the labels are either filled or blank
         ' together.
-        mnuEdit_CopyNM.Enabled = CBool(IIf(lblNM.Text = "", False, True))
+        mnuEdit_CopyNM.Enabled = lblNM.Text <> ""
         mnuEdit_CopySM.Enabled = mnuEdit_CopyNM.Enabled
         mnuEdit_CopyMeters.Enabled = mnuEdit_CopyNM.Enabled
         mnuEdit_CopyFeet.Enabled = mnuEdit_CopyNM.Enabled

@@ -355,7 +355,7 @@ Module modCommon
     oMIEdit = frmCurrent.Menu.MenuItems(1)
     If TypeOf ctlCurrent Is TextBox Then
       m_ctlCurrent = ctlCurrent
-      bEditsAvailable = CType(IIf(m_ctlCurrent.Text <> "", True, False), Boolean)
+      bEditsAvailable = m_ctlCurrent.Text <> ""
       ' Copy only needs text, so it stays available in read-only boxes.
       oMIEdit.MenuItems(g_iEDIT_COPY).Enabled = bEditsAvailable
 
@@ -367,7 +367,7 @@ Module modCommon
       Else
         oMIEdit.MenuItems(g_iEDIT_CUT).Enabled = bEditsAvailable
         ' Paste depends on the private clipboard holding text, not on the box's own content.
-        oMIEdit.MenuItems(g_iEDIT_PASTE).Enabled = CType(IIf(m_cTextClipboard <> "", True, False), Boolean)
+        oMIEdit.MenuItems(g_iEDIT_PASTE).Enabled = m_cTextClipboard <> ""
         oMIEdit.MenuItems(g_iEDIT_CLEAR).Enabled = bEditsAvailable
       End If
     ElseIf TypeOf ctlCurrent Is Label Then
