@@ -201,7 +201,6 @@ Public Class frmBeaufort
     ''' + 1) is valid for every force.
     ''' </summary>
     Dim m_asRow(13) As Single
-    Dim m_sSpecPos As Single
     Dim m_iSpecNum As Integer = 0
     ''' <summary>
     ''' Dragging changes the selection only between MouseDown and MouseUp.

@@ -281,8 +281,8 @@ Partial Public Class frmMain
         If m_bFormLoaded Then
             ' The default theme uses AnchorGraphic1.gif and every dark theme uses
             ' AnchorGraphic2.gif. The resource name is prefixed with g_cApp_Name.
-            Dim strCILImage As String = ".AnchorGraphic" & IIf(g_iColourSelectionIndex = g_iCOLOUR_DEFAULT, "1", "2") & ".gif"
-            Dim stmImage As System.IO.Stream = System.Reflection.Assembly.GetExecutingAssembly.GetManifestResourceStream(g_cApp_Name & strCILImage)
+            Dim strImageName As String = ".AnchorGraphic" & IIf(g_iColourSelectionIndex = g_iCOLOUR_DEFAULT, "1", "2") & ".gif"
+            Dim stmImage As System.IO.Stream = System.Reflection.Assembly.GetExecutingAssembly.GetManifestResourceStream(g_cApp_Name & strImageName)
             Dim myImage As New Bitmap(stmImage)
 
             Dim ImageAttr As New Imaging.ImageAttributes
